@@ -1,0 +1,4 @@
+Partial Class DocumentsPDF
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class UserEdit
+    Inherits System.Windows.Forms.Form
+
+End Class
