@@ -11,6 +11,12 @@ Module AppBarHelper
     Public Const ABE_TOP = &H1
     Public Const ABE_RIGHT = &H2
     Public Const ABE_BOTTOM = &H3
+    Public Enum ABEdge
+        ABE_LEFT = 0
+        ABE_TOP = 1
+        ABE_RIGHT = 2
+        ABE_BOTTOM = 3
+    End Enum
     Public AppBarCallback As UInt32
 
     Public Structure APPBARDATA

@@ -251,7 +251,7 @@ Public Class CheckAsfalistikiIkanotita
     End Sub
 
     Private Sub CheckAsfalistikiIkanotita_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
-        If e.KeyCode = Keys.Escape Then
+        If e.KeyCode = System.Windows.Forms.Keys.Escape Then
             ' Works from any control because KeyPreview is on.
             Me.Close()
         End If

@@ -113,7 +113,7 @@ Partial Public Class DocumentsPDF
     End Sub
 
     Private Sub DocumentsPDF_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If e.KeyCode = Keys.Escape Then DialogResult = DialogResult.Cancel
+        If e.KeyCode = System.Windows.Forms.Keys.Escape Then DialogResult = DialogResult.Cancel
     End Sub
 
 #End Region
@@ -317,18 +317,18 @@ Partial Public Class DocumentsPDF
     Private Sub DocsAADED211_EkproswpoiListView_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DocsAADED211_EkproswpoiListView.KeyUp
         ' Insert and Delete go through the toolbar buttons, so the keyboard path gets the same
         ' limit checks as clicking.
-        If e.KeyCode = Keys.Insert Then DocsAADED211_EkproswpoiAddToolStripButton.PerformClick()
-        If e.KeyCode = Keys.Delete Then DocsAADED211_EkproswpoiDeleteToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Insert Then DocsAADED211_EkproswpoiAddToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Delete Then DocsAADED211_EkproswpoiDeleteToolStripButton.PerformClick()
     End Sub
 
     Private Sub DocsAADED211_MeliListView_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DocsAADED211_MeliListView.KeyUp
-        If e.KeyCode = Keys.Insert Then DocsAADED211_MeliAddToolStripButton.PerformClick()
-        If e.KeyCode = Keys.Delete Then DocsAADED211_MeliDeleteToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Insert Then DocsAADED211_MeliAddToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Delete Then DocsAADED211_MeliDeleteToolStripButton.PerformClick()
     End Sub
 
     Private Sub DocsAADED211_KADListView_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DocsAADED211_KADListView.KeyUp
-        If e.KeyCode = Keys.Insert Then DocsAADED211_KADAddToolStripButton.PerformClick()
-        If e.KeyCode = Keys.Delete Then DocsAADED211_KADDeleteToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Insert Then DocsAADED211_KADAddToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Delete Then DocsAADED211_KADDeleteToolStripButton.PerformClick()
     End Sub
 
 #End Region
@@ -369,8 +369,8 @@ Partial Public Class DocumentsPDF
     End Sub
 
     Private Sub DocsAADED210_SxetizomenoiListView_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DocsAADED210_SxetizomenoiListView.KeyUp
-        If e.KeyCode = Keys.Insert Then DocsAADED210_SxetizomenoiAddToolStripButton.PerformClick()
-        If e.KeyCode = Keys.Delete Then DocsAADED210_SxetizomenoiDeleteToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Insert Then DocsAADED210_SxetizomenoiAddToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Delete Then DocsAADED210_SxetizomenoiDeleteToolStripButton.PerformClick()
     End Sub
 
     Private Sub DocsAADED210_FamilyStatusCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocsAADED210_FamilyStatusCheckBox.CheckedChanged

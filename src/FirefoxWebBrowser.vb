@@ -71,13 +71,13 @@ Public Class FirefoxWebBrowser
                         'Έλεγχος αν είναι λογαριασμός λογιστή
                         If FirefoxMTFGeckoWebBrowser.Document.GetElementsByName("taxpayerVatNumberPattern").Count > 0 Then
                             MsgBox("Η υπηρεσία αυτή δεν είναι διαθέσιμη για λογαριασμούς λογιστών.", vbCritical, "Λογαριασμός λογιστή")
-                            DialogResult = Windows.Forms.DialogResult.Abort
+                            DialogResult = System.Windows.Forms.DialogResult.Abort
                             Exit Sub
                         End If
 
                         'Έλεγχος αν το TAXISNET είναι φορτωμένο στην αρχική σελίδα προσωποποιημένης υπηρεσίας
                         If FirefoxMTFGeckoWebBrowser.Document.GetElementsByName("document.f010").Count = 0 Then
-                            DialogResult = Windows.Forms.DialogResult.Abort
+                            DialogResult = System.Windows.Forms.DialogResult.Abort
                             Exit Sub
                         End If
 
@@ -126,7 +126,7 @@ Public Class FirefoxWebBrowser
                         ' Setting DialogResult on a dialog shown with ShowDialog closes it. The
                         ' Abort paths above leave through Exit Sub, which also skips the step
                         ' increment.
-                        DialogResult = Windows.Forms.DialogResult.OK
+                        DialogResult = System.Windows.Forms.DialogResult.OK
                 End Select
             Case "GetUserEmailAndMobileFromTaxisnet" 'Φόρμα Ενημέρωσης Στοιχείων στο Δηλώσεων Επικοινωνίας - ΓΓΠΣ
                 Select Case ActiveStep
@@ -166,9 +166,9 @@ Public Class FirefoxWebBrowser
                             Next
                             ' OK is returned whenever any element matched the class list, even if
                             ' none of the three fields was filled.
-                            DialogResult = Windows.Forms.DialogResult.OK
+                            DialogResult = System.Windows.Forms.DialogResult.OK
                         Else
-                            DialogResult = Windows.Forms.DialogResult.Abort
+                            DialogResult = System.Windows.Forms.DialogResult.Abort
                         End If
                 End Select
             Case "GetInfoFromAMKA"

@@ -226,15 +226,15 @@ Public Class HeatInvoices
 
     Private Sub HeatInvoicesListView_KeyUp(sender As Object, e As KeyEventArgs) Handles HeatInvoicesListView.KeyUp
         ' Insert adds a record, and Delete goes through the same confirmation as the button.
-        If e.KeyCode = Keys.Insert Then HeatInvoices_AddToolStripButton.PerformClick()
-        If e.KeyCode = Keys.Delete Then HeatInvoices_DeleteToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Insert Then HeatInvoices_AddToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Delete Then HeatInvoices_DeleteToolStripButton.PerformClick()
     End Sub
     Private Sub HeatInvoices_SearchYearToolStripComboBox_KeyUp(sender As Object, e As KeyEventArgs) Handles HeatInvoices_SearchYearToolStripComboBox.KeyUp
-        If e.KeyCode = Keys.Enter Then HeatInvoices_SearchToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then HeatInvoices_SearchToolStripButton.PerformClick()
     End Sub
 
     Private Sub HeatInvoices_SearchNameToolStripComboBox_KeyUp(sender As Object, e As KeyEventArgs) Handles HeatInvoices_SearchNameToolStripComboBox.KeyUp
-        If e.KeyCode = Keys.Enter Then HeatInvoices_SearchToolStripButton.PerformClick()
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then HeatInvoices_SearchToolStripButton.PerformClick()
     End Sub
 
     Private Sub HeatInvoices_DeleteToolStripButton_Click(sender As Object, e As EventArgs) Handles HeatInvoices_DeleteToolStripButton.Click

@@ -347,7 +347,6 @@ Partial Module MyTaxFriendModule
         End If
     End Function
 
-    Private Const VK_CAPITAL As Integer = &H14    'CapsLock
 
     Public Sub DisableCapsLock()
         ' The key toggles, so a press and release is sent only when Caps Lock is on; sending it

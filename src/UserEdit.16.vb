@@ -74,7 +74,7 @@ Partial Public Class UserEdit
         ' rebuilt from the stored vehicles.
         driver.Quit()
         Me.Cursor = Cursors.Default
-        FillCarsListView(UserAFMTextBox.Text, UserCarsInfoListView, isUserEdit:=True)
+        FillCarsListView(UserAFMTextBox.Text, UserCarsInfoListView, showdisabled:=True)
 
     End Sub
 
@@ -154,7 +154,7 @@ Partial Public Class UserEdit
 
         driver.Quit()
         Me.Cursor = Cursors.Default
-        FillCarsListView(UserAFMTextBox.Text, UserCarsInfoListView, isUserEdit:=True)
+        FillCarsListView(UserAFMTextBox.Text, UserCarsInfoListView, showdisabled:=True)
 
     End Sub
 

@@ -79,14 +79,14 @@ Partial Public Class UserEdit
                         ' AMKA and AFMOwner are left unchanged here because they form the lookup
                         ' key of the existing entry.
                         With ChildrenInfo(GetChildIndexbyAMKAandParentAFM(UsersInfo(.UsersListView.SelectedItems(0).Text).AMKA, Me.UserAFMTextBox.Text))
-                            .Surname = UsersInfo(.UsersListView.SelectedItems(0).Text).Eponimo
-                            .Firstname = UsersInfo(.UsersListView.SelectedItems(0).Text).Onoma
-                            .FathersName = UsersInfo(.UsersListView.SelectedItems(0).Text).OnomaPatera
-                            .MothersName = UsersInfo(.UsersListView.SelectedItems(0).Text).OnomaMiteras
-                            .Gender = UsersInfo(.UsersListView.SelectedItems(0).Text).Gender
-                            .BirthDate = UsersInfo(.UsersListView.SelectedItems(0).Text).HmerominiaGennisis
-                            .AFM = UsersInfo(.UsersListView.SelectedItems(0).Text).AFM
-                            .EducationType = UsersInfo(.UsersListView.SelectedItems(0).Text).EducationType
+                            .Surname = UsersInfo(SelectFromList.UsersListView.SelectedItems(0).Text).Eponimo
+                            .Firstname = UsersInfo(SelectFromList.UsersListView.SelectedItems(0).Text).Onoma
+                            .FathersName = UsersInfo(SelectFromList.UsersListView.SelectedItems(0).Text).OnomaPatera
+                            .MothersName = UsersInfo(SelectFromList.UsersListView.SelectedItems(0).Text).OnomaMiteras
+                            .Gender = UsersInfo(SelectFromList.UsersListView.SelectedItems(0).Text).Gender
+                            .BirthDate = UsersInfo(SelectFromList.UsersListView.SelectedItems(0).Text).HmerominiaGennisis
+                            .AFM = UsersInfo(SelectFromList.UsersListView.SelectedItems(0).Text).AFM
+                            .EducationType = UsersInfo(SelectFromList.UsersListView.SelectedItems(0).Text).EducationType
                         End With
                         FillChildrenListView(Me.UserAFMTextBox.Text, UserChildrenInfoListView)
 

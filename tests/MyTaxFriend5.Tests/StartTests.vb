@@ -1,0 +1,37 @@
+Imports System.IO
+Imports MyTaxFriend5.MyTaxFriendModule
+
+<Collection("Program")>
+Public Class StartTests
+    Public Shared ReadOnly AppDir As String = RealDirectoryPath()
+
+    ''' <summary>The start: the application framework's first form is LoginForm; the first run asks
+    ''' for the password twice and writes mtf4.dat; the password opens MainWindow and LoginForm closes.</summary>
+    <Fact>
+    Public Sub FirstRunPasswordReachesMainWindow()
+        File.Delete(AppDir & "mtf4.dat")
+        Dim app As New MyTaxFriend5.My.MyApplication
+        Dim mainForm = Ui.Run(Function()
+                                  GetType(MyTaxFriend5.My.MyApplication).GetMethod("OnCreateMainForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, Nothing)
+                                  Return app.MainForm
+                              End Function)
+        Assert.IsType(Of MyTaxFriend5.LoginForm)(mainForm)
+        Assert.Equal(Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterAllFormsClose, app.ShutdownStyle)
+
+        Ui.Post(Sub() mainForm.Show())
+        Assert.True(Ui.Answer("μεταφέρετε", DialogResult.No))
+        Assert.True(Ui.Answer("ορίστε κωδικό", DialogResult.OK, "1234"))
+        Assert.True(Ui.Answer("Γράψτε ξανά", DialogResult.OK, "1234"))
+        Dim login = CType(Ui.WaitForm(Function(f) TypeOf f Is MyTaxFriend5.LoginForm), MyTaxFriend5.LoginForm)
+        Assert.NotNull(login)
+        Assert.True(File.Exists(AppDir & "mtf4.dat"))
+
+        Ui.Post(Sub()
+                    login.PasswordTextBox.Text = "1234"
+                    login.OK.PerformClick()
+                End Sub)
+        Ui.Answer("Πρώτη εκκίνηση", DialogResult.No)
+        Assert.NotNull(Ui.WaitForm(Function(f) TypeOf f Is MyTaxFriend5.MainWindow))
+        Assert.False(Ui.Run(Function() login.Visible))
+    End Sub
+End Class

@@ -1,0 +1,77 @@
+Imports System.Threading
+
+''' <summary>
+''' One UI thread for all tests (the program keeps its state in modules and default form
+''' instances). Actions run on it through Invoke; dialogs that the program opens (MsgBox,
+''' InputBox, its own forms) are found in Application.OpenForms and answered from the test thread.
+''' </summary>
+Public Module Ui
+    Private Marshal As Control
+    Private ReadOnly Ready As New ManualResetEventSlim(False)
+
+    Private Sub Start()
+        If Marshal IsNot Nothing Then Exit Sub
+        Dim t As New Thread(Sub()
+                                Marshal = New Control()
+                                Marshal.CreateControl()
+                                Dim h = Marshal.Handle
+                                Ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Ready.Wait()
+    End Sub
+
+    ''' <summary>Runs f on the UI thread and waits for it (f must not open a modal dialog).</summary>
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Start()
+        Return CType(Marshal.Invoke(f), T)
+    End Function
+
+    Public Sub Run(a As Action)
+        Start()
+        Marshal.Invoke(a)
+    End Sub
+
+    ''' <summary>Starts a on the UI thread without waiting (for actions that open modal dialogs).</summary>
+    Public Sub Post(a As Action)
+        Start()
+        Marshal.BeginInvoke(a)
+    End Sub
+
+    ''' <summary>Waits until an open form fits, and returns it (Nothing after the timeout).</summary>
+    Public Function WaitForm(fits As Func(Of Form, Boolean), Optional seconds As Integer = 20) As Form
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        Do While DateTime.Now < until
+            Dim found = Run(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso fits(f)))
+            If found IsNot Nothing Then Return found
+            Thread.Sleep(100)
+        Loop
+        Return Nothing
+    End Function
+
+    ''' <summary>Waits for a message box (or input box) whose text holds part, and answers it.</summary>
+    Public Function Answer(part As String, result As DialogResult, Optional input As String = Nothing, Optional seconds As Integer = 20) As Boolean
+        Dim box = WaitForm(Function(f) (f.Text & " " & AllText(f)).Contains(part), seconds)
+        If box Is Nothing Then Return False
+        Run(Sub()
+                If input IsNot Nothing Then
+                    Controls(box).OfType(Of TextBox)().First().Text = input
+                    Dim okButton = Controls(box).OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK OrElse b.Text.Replace("&", "").ToUpper() = "OK")
+                    If okButton IsNot Nothing Then okButton.PerformClick() : Exit Sub
+                End If
+                box.DialogResult = result
+            End Sub)
+        Return True
+    End Function
+
+    Public Function Controls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Controls(x)))
+    End Function
+
+    Private Function AllText(f As Form) As String
+        Return String.Join(" ", Controls(f).Select(Function(c) c.Text))
+    End Function
+End Module
