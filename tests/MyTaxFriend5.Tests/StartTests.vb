@@ -11,14 +11,18 @@ Public Class StartTests
     Public Sub FirstRunPasswordReachesMainWindow()
         File.Delete(AppDir & "mtf4.dat")
         Dim app As New MyTaxFriend5.My.MyApplication
-        Dim mainForm = Ui.Run(Function()
-                                  GetType(MyTaxFriend5.My.MyApplication).GetMethod("OnCreateMainForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, Nothing)
-                                  Return app.MainForm
-                              End Function)
+        Const Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim appType = GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase)
+        Dim mainForm As Form = Ui.Run(Function()
+                                          GetType(MyTaxFriend5.My.MyApplication).GetMethod("OnCreateMainForm", Hidden).Invoke(app, Nothing)
+                                          Return appType.GetProperty("MainForm", Hidden).GetValue(app)
+                                      End Function)
         Assert.IsType(Of MyTaxFriend5.LoginForm)(mainForm)
-        Assert.Equal(Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterAllFormsClose, app.ShutdownStyle)
+        Assert.Equal(Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterAllFormsClose, appType.GetProperty("ShutdownStyle", Hidden).GetValue(app))
 
         Ui.Post(Sub() mainForm.Show())
+        ' The tutorial link goes to the system's opener; where there is none, the program says so.
+        Ui.Answer("Αποτυχία", DialogResult.OK, seconds:=5)
         Assert.True(Ui.Answer("μεταφέρετε", DialogResult.No))
         Assert.True(Ui.Answer("ορίστε κωδικό", DialogResult.OK, "1234"))
         Assert.True(Ui.Answer("Γράψτε ξανά", DialogResult.OK, "1234"))

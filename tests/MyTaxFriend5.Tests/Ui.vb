@@ -72,6 +72,9 @@ Public Module Ui
     End Function
 
     Private Function AllText(f As Form) As String
-        Return String.Join(" ", Controls(f).Select(Function(c) c.Text))
+        ' Mono's message box draws its text itself: the text is in a field of the form.
+        Dim drawn = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))
+        Return String.Join(" ", Controls(f).Select(Function(c) c.Text).Concat(drawn))
     End Function
 End Module
