@@ -600,7 +600,7 @@ Partial Module MyTaxFriendModule
             .Add(aFieldItem)
 
             aFieldItem = New DataIndexOfFields
-            ' Boolean, like IsForeigner, WorkAddress_FPA and DisabilityActive. These four are
+            ' Boolean, like IsForeigner, WorkAddressFPAActive and DisabilityActive. These four are
             ' the only boolean entries.
             aFieldItem.FieldCodeID = "HomeAddress_NoRent"
             aFieldItem.FieldName = "Κατοικία: Παραχώρηση"
@@ -656,7 +656,7 @@ Partial Module MyTaxFriendModule
 
             aFieldItem = New DataIndexOfFields
             ' Boolean flag, placed among the text-typed WorkAddress_ entries.
-            aFieldItem.FieldCodeID = "WorkAddress_FPA"
+            aFieldItem.FieldCodeID = "WorkAddressFPAActive"
             aFieldItem.FieldName = "Εργασία: Υπαγωγή σε ΦΠΑ"
             aFieldItem.FieldType = "boolean"
             .Add(aFieldItem)

@@ -189,9 +189,8 @@ Partial Module MyTaxFriendModule
             Case "WorkAddress_DOY" : Return theuser.WorkAddress_DOY
             Case "WorkAddress_Title" : Return theuser.WorkAddress_Title
             Case "WorkAddress_NomikoDescr" : Return theuser.WorkAddress_NomikoDescr
-            ' The key name differs from the property it reads, WorkAddressFPAActive. A search by
-            ' key name alone will not find the property.
-            Case "WorkAddress_FPA" : Return If(theuser.WorkAddressFPAActive, " ", "")
+            ' The card keeps the VAT flag as "Y", "N" or "".
+            Case "WorkAddressFPAActive" : Return If(theuser.WorkAddressFPAActive = "Y", " ", "")
             Case "HomeAddress_KAEK" : Return theuser.HomeAddress_KAEK
             Case "Child_SchoolYear" : If ActiveChildIndex > -1 Then Return ChildrenInfo(ActiveChildIndex).SchoolYear
 

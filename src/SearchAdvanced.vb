@@ -215,7 +215,7 @@ Public Class SearchAdvanced
                             End Select
                         Case "boolean"
                             Dim FIELDb As Reflection.FieldInfo = GetType(DataUsers).GetField(GetIndexOfFieldsIDByName(.Items(F).Text))
-                            Dim UBoolean As Boolean = FIELDb.GetValue(ActiveUserInfo)
+                            Dim UBoolean As Boolean = If(TypeOf FIELDb.GetValue(ActiveUserInfo) Is String, FIELDb.GetValue(ActiveUserInfo) = "Y", FIELDb.GetValue(ActiveUserInfo))
                             Select Case .Items(F).SubItems(1).Text
                                 Case "="
                                     If CStr(Term) = "ΟΧΙ" And UBoolean = False Then Flag(F) = 0

@@ -29,6 +29,8 @@ Public Class StartTests
         Dim login = CType(Ui.WaitForm(Function(f) TypeOf f Is MyTaxFriend5.LoginForm), MyTaxFriend5.LoginForm)
         Assert.NotNull(login)
         Assert.True(File.Exists(AppDir & "mtf4.dat"))
+        ' This session's data key is the one that the next session reads back from mtf4.dat.
+        Assert.Equal(DecryptLog(IntroCodeCrypt), PassMePlease)
 
         Ui.Post(Sub()
                     login.PasswordTextBox.Text = "1234"
