@@ -8,25 +8,16 @@ ROOT=$(pwd)
 B=$ROOT/build
 export MONO_IOMAP=all
 dotnet build tests/MyTaxFriend5.Tests/MyTaxFriend5.Tests.vbproj -nologo -v q || { echo "0 passed, 1 failed"; exit 1; }
-for s in stubs/*/*.vbproj; do
-  case "$s" in stubs/Gecko/*|stubs/iText/*) ;; *) dotnet build "$s" -nologo -v q >/dev/null || { echo "build of $s failed"; echo "0 passed, 1 failed"; exit 1; } ;; esac
-done
 T=$B/tests
 RUNNER=$(dirname "$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)")
 cp -f "$RUNNER"/* "$T"/
 
-pids=()
-cleanup() { for p in "${pids[@]}"; do kill "$p" 2>/dev/null; done; }
-trap cleanup EXIT
 export DISPLAY=:77
-Xvfb :77 -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 & pids+=($!)
-[ -x stubs/chrome/setup.sh ] && bash stubs/chrome/setup.sh "$B" >/dev/null
-export MTF_STANDIN_PORT=8443
-for srv in "$B"/stubs/*/*.exe; do
-  case "$srv" in */PortalServer/*) (cd "$(dirname "$srv")" && exec mono "$srv" $MTF_STANDIN_PORT) >/tmp/mtf-portal.log 2>&1 & pids+=($!) ;;
-                 *) (cd "$(dirname "$srv")" && exec mono "$srv") >/tmp/mtf-$(basename "$srv" .exe).log 2>&1 & pids+=($!) ;; esac
-done
-sleep 3
+Xvfb :77 -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 & XVFB=$!
+. tools/standins.sh "$T"
+trap 'standins_stop; kill $XVFB 2>/dev/null' EXIT
+# The tests run inside the runner, so the program's configuration (as the stand-ins set it) is the runner's.
+cp -f "$T/MyTaxFriend5.exe.config" "$T/xunit.console.exe.config"
 
 cd "$T"
 mono xunit.console.exe MyTaxFriend5.Tests.dll -noshadow -noappdomain -parallel none 2>&1 | tee /tmp/mtf-tests.log
