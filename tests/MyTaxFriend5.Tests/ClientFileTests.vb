@@ -2,8 +2,9 @@ Imports System.IO
 Imports System.Threading
 Imports MyTaxFriend5.MyTaxFriendModule
 
-<Collection("Program")>
 Public Class ClientFileTests
+    Inherits ProgramTest
+
     Private Shared ReadOnly AppDir As String = RealDirectoryPath()
 
     ''' <summary>Clears the lists and writes a new client file with password "1234".</summary>

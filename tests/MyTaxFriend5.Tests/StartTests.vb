@@ -1,8 +1,9 @@
 Imports System.IO
 Imports MyTaxFriend5.MyTaxFriendModule
 
-<Collection("Program")>
 Public Class StartTests
+    Inherits ProgramTest
+
     Public Shared ReadOnly AppDir As String = RealDirectoryPath()
 
     ''' <summary>The start: the application framework's first form is LoginForm; the first run asks

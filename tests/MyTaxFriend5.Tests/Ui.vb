@@ -67,6 +67,16 @@ Public Module Ui
         Return True
     End Function
 
+    ''' <summary>Cancels every modal dialog still open (a failed test must not block the next one).</summary>
+    Public Sub CloseDialogs()
+        For i As Integer = 1 To 20
+            Dim open = Run(Function() Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible))
+            If open Is Nothing Then Exit Sub
+            Run(Sub() open.DialogResult = DialogResult.Cancel)
+            Thread.Sleep(200)
+        Next
+    End Sub
+
     Public Function Controls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Controls(x)))
     End Function
@@ -78,3 +88,14 @@ Public Module Ui
         Return String.Join(" ", Controls(f).Select(Function(c) c.Text).Concat(drawn))
     End Function
 End Module
+
+''' <summary>Every test class of the program derives from this: all run in one collection, on the one
+''' UI thread, and a dialog that a failed test left open is cancelled after it.</summary>
+<Collection("Program")>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.CloseDialogs()
+    End Sub
+End Class
