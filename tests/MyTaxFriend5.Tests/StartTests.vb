@@ -11,6 +11,7 @@ Public Class StartTests
     <Fact>
     Public Sub FirstRunPasswordReachesMainWindow()
         File.Delete(AppDir & "mtf4.dat")
+        File.Delete(AppDir & "settings.dat")
         Dim app As New MyTaxFriend5.My.MyApplication
         Const Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim appType = GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase)
@@ -27,9 +28,8 @@ Public Class StartTests
         Assert.True(Ui.Answer("μεταφέρετε", DialogResult.No))
         Assert.True(Ui.Answer("ορίστε κωδικό", DialogResult.OK, "1234"))
         Assert.True(Ui.Answer("Γράψτε ξανά", DialogResult.OK, "1234"))
-        Dim login = CType(Ui.WaitForm(Function(f) TypeOf f Is MyTaxFriend5.LoginForm), MyTaxFriend5.LoginForm)
-        Assert.NotNull(login)
-        Assert.True(File.Exists(AppDir & "mtf4.dat"))
+        Dim login = CType(mainForm, MyTaxFriend5.LoginForm)
+        Assert.True(Threading.SpinWait.SpinUntil(Function() File.Exists(AppDir & "mtf4.dat"), 10000))
         ' This session's data key is the one that the next session reads back from mtf4.dat.
         Assert.Equal(DecryptLog(IntroCodeCrypt), PassMePlease)
 
@@ -38,6 +38,8 @@ Public Class StartTests
                     login.OK.PerformClick()
                 End Sub)
         Ui.Answer("Πρώτη εκκίνηση", DialogResult.No)
+        ' The update check at start finds the stand-in's newer services package (the update tests install it).
+        Ui.Answer("Βρέθηκε νέα έκδοση υπηρεσιών", DialogResult.No, seconds:=10)
         Assert.NotNull(Ui.WaitForm(Function(f) TypeOf f Is MyTaxFriend5.MainWindow))
         Assert.False(Ui.Run(Function() login.Visible))
     End Sub
