@@ -253,6 +253,9 @@ Partial Public Class UserEdit
             .Codes_OAED_Username = EncryptMe(CodesProc_GetStringFromListview(Codes_OtherListView, .Codes_OAED_Title, 1, 0))
             .Codes_OAED_Password = EncryptMe(CodesProc_GetStringFromListview(Codes_OtherListView, .Codes_OAED_Title, 2, 0))
             .Codes_OAED_Key = EncryptMe(CodesProc_GetStringFromListview(Codes_OtherListView, .Codes_OAED_Title, 3, 0))
+            .Codes_EOPYY_Username = EncryptMe(CodesProc_GetStringFromListview(Codes_OtherListView, .Codes_EOPYY_Title, 1, 0))
+            .Codes_EOPYY_Password = EncryptMe(CodesProc_GetStringFromListview(Codes_OtherListView, .Codes_EOPYY_Title, 2, 0))
+            .Codes_EOPYY_Key = EncryptMe(CodesProc_GetStringFromListview(Codes_OtherListView, .Codes_EOPYY_Title, 3, 0))
 
             .Codes_KEAO_Tameio = EncryptMe(CodesProc_GetStringFromListview(Codes_OtherListView, .Codes_KEAO_Title, 4, 0))
             .Codes_KEAO_Username = EncryptMe(CodesProc_GetStringFromListview(Codes_OtherListView, .Codes_KEAO_Title, 1, 0))
