@@ -9,6 +9,8 @@ Public Class WindowsTests
     Public Sub EveryWindowOpens()
         ClientFileTests.NewClientFile()
         ActiveUserInfo = ClientFileTests.NewClient("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
+        ' The Command Center's app-bar option needs Windows' shell32 (see the README): it is off here.
+        CommandsSettings_AppBarActivation = False
         Dim failed As New List(Of String)
         For Each formType In GetType(MyTaxFriend5.LoginForm).Assembly.GetTypes().Where(Function(t) t.IsSubclassOf(GetType(Form)) AndAlso Not t.IsAbstract).OrderBy(Function(t) t.Name)
             Ui.Post(Sub()
@@ -39,6 +41,7 @@ Public Class WindowsTests
                 Ui.Run(Sub() shown.Dispose())
             End If
         Next
+        CommandsSettings_AppBarActivation = True
         Assert.Empty(failed)
     End Sub
 End Class
