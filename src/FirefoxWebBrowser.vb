@@ -63,10 +63,9 @@ Public Class FirefoxWebBrowser
                     Case 1  'Συμπλήρωσε οθόνη login
                         ServiceCommand_Taxisnet_FillTextboxByName("username", "value", UserEdit.UserTaxisUsernameTextBox.Text)  'Συμπλήρωσε πεδίο χρήστη
                         ServiceCommand_Taxisnet_FillTextboxByName("password", "value", UserEdit.UserTaxisPasswordTextBox.Text)  'Συμπλήρωσε πεδίο κωδικού
-                        ' SendKeys types into the focused window, so the browser must still have
-                        ' focus for Enter to submit the login. The page load that follows runs
-                        ' step 2.
-                        SendKeys.SendWait("{Enter}")
+                        ' The login form (the first form) is submitted, as Enter would; SendKeys
+                        ' reaches no window here. The page load that follows runs step 2.
+                        ServiceCommand_Taxisnet_FormClickSubmit(0)
                     Case 2
                         'Έλεγχος αν είναι λογαριασμός λογιστή
                         If FirefoxMTFGeckoWebBrowser.Document.GetElementsByName("taxpayerVatNumberPattern").Count > 0 Then
