@@ -256,6 +256,8 @@ Public Class ClientJobsTests
         Client("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
         ExportAll(False)
         ExportSettings()
+        ' The main window's start makes the docs folder, which the backup packs.
+        Directory.CreateDirectory(RealDirectoryPath() & "docs")
         Dim zip = Path.Combine(Path.GetTempPath(), "mtf-backup.zip")
         File.Delete(zip)
         Dim done = Start(Sub() F.MainWindow.SettingsAndSystem_BackupToolStripMenuItem.PerformClick())

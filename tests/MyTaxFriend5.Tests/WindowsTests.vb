@@ -9,12 +9,13 @@ Public Class WindowsTests
     Public Sub EveryWindowOpens()
         ClientFileTests.NewClientFile()
         ActiveUserInfo = ClientFileTests.NewClient("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
-        ' The Command Center's app-bar option needs Windows' shell32 (see the README): it is off here.
-        CommandsSettings_AppBarActivation = False
         Dim failed As New List(Of String)
         For Each formType In GetType(MyTaxFriend5.LoginForm).Assembly.GetTypes().Where(Function(t) t.IsSubclassOf(GetType(Form)) AndAlso Not t.IsAbstract).OrderBy(Function(t) t.Name)
             Ui.Post(Sub()
                         Try
+                            ' The Command Center's app-bar option needs Windows' shell32 (see the README): it is
+                            ' off here (LoginForm reads it back from settings.dat as it opens).
+                            CommandsSettings_AppBarActivation = False
                             Dim f = CType(Activator.CreateInstance(formType), Form)
                             f.Show()
                             For Each tabs In Ui.Controls(f).OfType(Of TabControl)()
