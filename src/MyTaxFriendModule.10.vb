@@ -9,6 +9,8 @@ Partial Module MyTaxFriendModule
         ''' </summary>
         Public Sub New()
             AsfalistikiEnimerotita_EmmesaList = New List(Of DataAsfalistikiIkanotitaEmmesa)
+            IDNumber = "" : HomeAddress_Number = "" : WorkAddress_Number = "" ' ExportAll writes these with .ToString
+            For Each d In GetType(DataUsers).GetFields().Where(Function(x) x.FieldType Is GetType(Date)) : d.SetValue(Me, DateSerial(1900, 1, 1)) : Next ' blank dates, as the card writes them
             Codes_IKA_Title = EncryptMe("ΙΚΑ")
             Codes_OAEE_Title = EncryptMe("ΟΑΕΕ")
             Codes_Epimelitirio_Title = EncryptMe("Επιμελητήριο")
@@ -48,18 +50,18 @@ Partial Module MyTaxFriendModule
         Public Firstname As String
         Public FathersName As String
         Public MothersName As String
-        Public BirthDate As Date
+        Public BirthDate As Date = DateSerial(1900, 1, 1)
         Public AMKA As String
         Public AFM As String
         Public EducationType As Integer = -1
         Public Gender As Integer = -1
         Public UniversityID As String
-        Public IEKRegistrationDate As Date
+        Public IEKRegistrationDate As Date = DateSerial(1900, 1, 1)
         Public SchoolID As String
         Public SchoolName As String
         Public SchoolClass As String
         Public SchoolYear As String
-        Public SchoolEndDate As Date
+        Public SchoolEndDate As Date = DateSerial(1900, 1, 1)
 
         ''' <summary>
         ''' A copy of the child with the named fields left unset (as on a new DataChildren).
@@ -96,7 +98,7 @@ Partial Module MyTaxFriendModule
         Public InvoiceAFM As String
         Public InvoiceMoney As Decimal
         Public IsKoinoxrista As Boolean
-        Public KoinoxristaInvoice As String
+        Public KoinoxristaInvoice As String = "" ' the copy button reads it with Regex.Match
         Public KoinoxristaDiaxeiristisAFM As String
         Public KoinoxristaMoney As Decimal
         Public AttachmentFile As String

@@ -1,12 +1,13 @@
 #!/usr/bin/env bash
 # Builds the program, its stand-ins and its tests, starts Xvfb and the stand-in servers on this
 # machine, runs the tests under Mono and prints 'N passed, N failed'. Needs mono-complete, xvfb,
-# chromium and chromium-driver (Debian packages; .ci/run installs them).
+# chromium, chromium-driver and openbox (Debian packages; .ci/run installs them).
 set -u
 cd "$(dirname "$0")/.."
 ROOT=$(pwd)
 B=$ROOT/build
 export MONO_IOMAP=all
+export LANG=el_GR.UTF-8 # the office's culture: D13 and D21 read portal dates with CDate
 dotnet build tests/MyTaxFriend5.Tests/MyTaxFriend5.Tests.vbproj -nologo -v q || { echo "0 passed, 1 failed"; exit 1; }
 T=$B/tests
 RUNNER=$(dirname "$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)")
@@ -14,13 +15,19 @@ cp -f "$RUNNER"/* "$T"/
 
 export DISPLAY=:77
 Xvfb :77 -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 & XVFB=$!
+sleep 1
+# A window manager: D10 minimizes its Chrome window, which needs one.
+openbox >/dev/null 2>&1 & WM=$!
+export MTF_STANDIN_USER=papadopoulos # the AADE pages sign this person in (their code types with SendKeys)
 . tools/standins.sh "$T"
-trap 'standins_stop; kill $XVFB 2>/dev/null' EXIT
+# Selenium reaches chromedriver on localhost: not through the update stand-in's proxy.
+export no_proxy=localhost,127.0.0.1
+trap 'standins_stop; kill $WM $XVFB 2>/dev/null' EXIT
 # The tests run inside the runner, so the program's configuration (as the stand-ins set it) is the runner's.
 cp -f "$T/MyTaxFriend5.exe.config" "$T/xunit.console.exe.config"
 
 cd "$T"
-mono xunit.console.exe MyTaxFriend5.Tests.dll -noshadow -noappdomain -parallel none 2>&1 | tee /tmp/mtf-tests.log
+timeout 3000 mono xunit.console.exe MyTaxFriend5.Tests.dll -noshadow -noappdomain -parallel none 2>&1 | tee /tmp/mtf-tests.log
 line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" /tmp/mtf-tests.log | tail -1)
 if [ -z "$line" ]; then echo "0 passed, 1 failed"; exit 1; fi
 total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/'); errors=$(echo "$line" | sed -E 's/.*Errors: ([0-9]+).*/\1/')

@@ -40,8 +40,8 @@ Public Module GovCommon
         Return (If(s, "")).ToUpperInvariant().Replace(" ", "").Replace("-", "")
     End Function
 
-    ''' <summary>The pages that wait for a person at a CAPTCHA show the program's alert() as a note in the page
-    ''' instead of a blocking dialog: the stand-in has no CAPTCHA, so nothing is left for the person to do.</summary>
+    ''' <summary>For the CAPTCHA pages (no CAPTCHA here): the program's alert() asks the person to solve it and close it; with
+    ''' no one to close it, the driver would dismiss it at the next command and fail that command. Here it is a note in the page.</summary>
     Public Const NoteForAlert As String = "<script>window.alert=function(m){var d=document.createElement('p');d.id='standin-note';d.textContent=m;document.body.insertBefore(d,document.body.firstChild);};</script>"
 End Module
 

@@ -40,7 +40,7 @@ Public Class OpekaPortal
                 If(kind = "stegasi", "<button type=""submit"">Είσοδος</button>", "<input type=""submit"" value=""Είσοδος"">") & "</form>"))
             Return True
         End If
-        ' The applications of the AMKA entered, latest first (KOT: latest latest).
+        ' The applications of the AMKA entered, latest first (KOT: latest last).
         Dim amka = If(s.ContainsKey(kind & ":amka"), s(kind & ":amka"), "")
         Dim apps = GovData("opeka").Elements(kind).Where(Function(x) A(x, "amka") = amka).
             OrderByDescending(Function(x) Date.ParseExact(A(x, "date"), "dd/MM/yyyy", CultureInfo.InvariantCulture)).ToList()
