@@ -12,6 +12,9 @@ Public Module Ui
     Private Sub Start()
         If Marshal IsNot Nothing Then Exit Sub
         Dim t As New Thread(Sub()
+                                ' An exception that a program's handler lets out is printed, and the UI thread goes on.
+                                Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                                AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine("UI thread: " & e.Exception.ToString())
                                 Marshal = New Control()
                                 Marshal.CreateControl()
                                 Dim h = Marshal.Handle

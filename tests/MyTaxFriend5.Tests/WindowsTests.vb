@@ -4,18 +4,16 @@ Public Class WindowsTests
     Inherits ProgramTest
 
     ''' <summary>Every window of the program opens with its resources (icons, images, image lists,
-    ''' texts), its Load code and each of its tabs, under Xvfb, without an exception.</summary>
+    ''' texts), its Load code and each of its tabs, under Xvfb, without an exception. The Command
+    ''' Center opens only for a service and a client: CommandCenterTests open it that way.</summary>
     <Fact>
     Public Sub EveryWindowOpens()
         ClientFileTests.NewClientFile()
         ActiveUserInfo = ClientFileTests.NewClient("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
         Dim failed As New List(Of String)
-        For Each formType In GetType(MyTaxFriend5.LoginForm).Assembly.GetTypes().Where(Function(t) t.IsSubclassOf(GetType(Form)) AndAlso Not t.IsAbstract).OrderBy(Function(t) t.Name)
+        For Each formType In GetType(MyTaxFriend5.LoginForm).Assembly.GetTypes().Where(Function(t) t.IsSubclassOf(GetType(Form)) AndAlso Not t.IsAbstract AndAlso t IsNot GetType(MyTaxFriend5.MTF5_CommandCenter)).OrderBy(Function(t) t.Name)
             Ui.Post(Sub()
                         Try
-                            ' The Command Center's app-bar option needs Windows' shell32 (see the README): it is
-                            ' off here (LoginForm reads it back from settings.dat as it opens).
-                            CommandsSettings_AppBarActivation = False
                             Dim f = CType(Activator.CreateInstance(formType), Form)
                             f.Show()
                             For Each tabs In Ui.Controls(f).OfType(Of TabControl)()
@@ -42,7 +40,6 @@ Public Class WindowsTests
                 Ui.Run(Sub() shown.Dispose())
             End If
         Next
-        CommandsSettings_AppBarActivation = True
         Assert.Empty(failed)
     End Sub
 End Class
