@@ -28,7 +28,7 @@ cp -f "$T/MyTaxFriend5.exe.config" "$T/xunit.console.exe.config"
 
 cd "$T"
 timeout 3000 mono xunit.console.exe MyTaxFriend5.Tests.dll -noshadow -noappdomain -parallel none 2>&1 | tee /tmp/mtf-tests.log
-line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" /tmp/mtf-tests.log | tail -1)
+line=$(grep -aE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" /tmp/mtf-tests.log | tail -1)
 if [ -z "$line" ]; then echo "0 passed, 1 failed"; exit 1; fi
 total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/'); errors=$(echo "$line" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
 failed=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/'); skipped=$(echo "$line" | sed -E 's/.*Skipped: ([0-9]+).*/\1/')
