@@ -78,12 +78,6 @@ Public Class ToolsTests
         Closed(p)
     End Sub
 
-    ''' <summary>Ui.Answer, then waits until the box's modal loop has ended (so that the next click is not run inside it).</summary>
-    Private Shared Function Reply(part As String, result As DialogResult, Optional input As String = Nothing, Optional seconds As Integer = 20) As Boolean
-        If Not Ui.Answer(part, result, input, seconds) Then Return False
-        Return SpinWait.SpinUntil(Function() Ui.Run(Function() Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal AndAlso f.GetType().Assembly IsNot GetType(UserEdit).Assembly)), 10000)
-    End Function
-
     ''' <summary>Waits until a dialog has closed (and so the form under it takes clicks again).</summary>
     Private Shared Sub Closed(dialog As Form)
         SpinWait.SpinUntil(Function() Ui.Run(Function() Not dialog.Visible AndAlso Not dialog.Modal), 10000)
@@ -150,7 +144,7 @@ Public Class ToolsTests
         Dim card = OpenCard(0)
         Click(Function() card.InsertUserToolStripButton)
         Pick("1")
-        Assert.True(Reply("επικαιροποιηθούν", DialogResult.Yes))
+        Assert.True(Ui.Answer("επικαιροποιηθούν", DialogResult.Yes))
         Assert.Equal("099887768", Settled(Function() card.UserAFMSizigouTextBox.Text))
         Assert.Equal("ΜΑΡΙΑ", Ui.Run(Function() card.UserOnomaSizigouTextBox.Text))
         Assert.Equal("123456783", B.AFMSoulmate)
@@ -212,8 +206,8 @@ Public Class ToolsTests
         Assert.Equal("ΕΛΕΝΗ", Settled(Function() Mine(A.AFM).Last().Firstname))
         SelectRow(card.UserChildrenInfoListView, CStr(ChildrenInfo.IndexOf(Mine(A.AFM).Last())))
         Click(Function() card.UserChildrenInfo_DeleteToolStripButton)
-        Assert.True(Reply("διαγράψετε την επιλεγμένη", DialogResult.Yes))
-        Assert.True(Reply("και από τη λίστα", DialogResult.Yes))
+        Assert.True(Ui.Answer("διαγράψετε την επιλεγμένη", DialogResult.Yes))
+        Assert.True(Ui.Answer("και από τη λίστα", DialogResult.Yes))
         Assert.Empty(Settled(Function() ChildrenInfo.Where(Function(c) c.AMKA = "01011012345").ToList()))
 
         ChildrenInfo.Add(New DataChildren With {.AFMOwner = B.AFM, .Firstname = "ΕΛΕΝΗ", .AMKA = "01011012345"})
@@ -234,7 +228,7 @@ Public Class ToolsTests
                       x.CarEdit_PlateTextBox.Text = plate
                       x.CarEdit_YearTextBox.Text = "2015"
                   End Sub)
-            Reply("υπάρχει ήδη", DialogResult.OK, seconds:=2)
+            Ui.Answer("υπάρχει ήδη", DialogResult.OK, seconds:=2)
         Next
         Assert.Equal({"ΝΑΒ1234", "ΙΚΧ9876"}, Settled(Function() CarsInfo.Where(Function(c) c.AFMOwner = A.AFM AndAlso c.Year = "2015").Select(Function(c) c.Plate).ToArray()))
         SelectRow(card.UserCarsInfoListView, "0")
@@ -246,11 +240,11 @@ Public Class ToolsTests
         Assert.Equal("ΛΕΥΚΟ False", Settled(Function() CarsInfo(0).CarColor & " " & CarsInfo(0).Active))
         SelectRow(card.UserCarsInfoListView, "0")
         Click(Function() card.UserCarInfo_SendToSoulmateToolStripButton)
-        Assert.True(Reply("ιδιοκτησία του/της συζύγου", DialogResult.Yes))
+        Assert.True(Ui.Answer("ιδιοκτησία του/της συζύγου", DialogResult.Yes))
         Assert.Equal(B.AFM, Settled(Function() CarsInfo(0).AFMOwner))
         SelectRow(card.UserCarsInfoListView, "1")
         Click(Function() card.UserCarInfo_DeleteToolStripButton)
-        Assert.True(Reply("διαγράψετε την επιλεγμένη εγγραφή οχήματος", DialogResult.Yes))
+        Assert.True(Ui.Answer("διαγράψετε την επιλεγμένη εγγραφή οχήματος", DialogResult.Yes))
         Assert.Equal("ΝΑΒ1234", Settled(Function() CarsInfo.Single().Plate))
         Assert.Equal(0, Ui.Run(Function() card.UserCarsInfoListView.Items.Count))
     End Sub
@@ -299,7 +293,7 @@ Public Class ToolsTests
         Dim card = OpenCard(0)
         Click(Function() GetType(UserEdit).GetProperty(button, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(card))
         Paste(text)
-        Assert.True(Reply(message, DialogResult.OK))
+        Assert.True(Ui.Answer(message, DialogResult.OK))
         Assert.Equal("", Settled(Function() card.UserUnemployedOAEDCardTextBox.Text & card.UserForeigner_ResidencePermitNumberTextBox.Text))
         Assert.Empty(ChildrenInfo)
     End Sub
@@ -316,7 +310,7 @@ Public Class ToolsTests
                     w.CSVFileTextBox.Text = csv
                     w.NextButton.PerformClick()
                 End Sub)
-        Assert.True(Reply("Λανθασμένη μορφή αρχείου", DialogResult.OK))
+        Assert.True(Ui.Answer("Λανθασμένη μορφή αρχείου", DialogResult.OK))
         File.WriteAllLines(csv, {"090000045;ΔΗΜΟΥ;ΚΩΣΤΑΣ;05/06/1970", "123456783;ΠΑΠΑΔΟΠΟΥΛΟΣ;ΓΙΩΡΓΟΣ;"})
         Ui.Run(Sub() w.NextButton.PerformClick())
         Ui.Post(Sub()
@@ -353,12 +347,12 @@ Public Class ToolsTests
         Dim csv = Path.Combine(Path.GetTempPath(), "export.csv"), xlsx = Path.ChangeExtension(csv, ".xlsx")
         Click(Function() x.DoExport_CSVToolStripButton)
         SaveAs(csv)
-        Assert.True(Reply("Εξαγωγή δεδομένων ολοκληρώθηκε", DialogResult.OK))
-        Reply("Αποτυχία", DialogResult.OK, seconds:=3) ' no program here opens the file (xdg-open)
+        Assert.True(Ui.Answer("Εξαγωγή δεδομένων ολοκληρώθηκε", DialogResult.OK))
+        Ui.Answer("Αποτυχία", DialogResult.OK, seconds:=3) ' no program here opens the file (xdg-open)
         Click(Function() x.DoExport_XSLXToolStripButton)
         SaveAs(xlsx)
-        Assert.True(Reply("Εξαγωγή δεδομένων ολοκληρώθηκε", DialogResult.OK))
-        Reply("Αποτυχία", DialogResult.OK, seconds:=3) ' no program here opens the file (xdg-open)
+        Assert.True(Ui.Answer("Εξαγωγή δεδομένων ολοκληρώθηκε", DialogResult.OK))
+        Ui.Answer("Αποτυχία", DialogResult.OK, seconds:=3) ' no program here opens the file (xdg-open)
         Assert.Equal({"""ΑΦΜ"",""Επώνυμο""", """099887768"",""ΝΙΚΟΛΑΟΥ""", """123456783"",""ΠΑΠΑΔΟΠΟΥΛΟΣ"""}, File.ReadAllLines(csv))
         Using book As New ClosedXML.Excel.XLWorkbook(xlsx)
             Assert.Equal("ΑΦΜ Επώνυμο 123456783 ΠΑΠΑΔΟΠΟΥΛΟΣ", String.Join(" ", book.Worksheet(1).Cell(1, 1).GetString(), book.Worksheet(1).Cell(1, 2).GetString(), book.Worksheet(1).Cell(3, 1).GetString(), book.Worksheet(1).Cell(3, 2).GetString()))
@@ -380,7 +374,7 @@ Public Class ToolsTests
                    p.FormInsertFieldToolStripButton.PerformClick()
                End Sub)
         Click(Function() p.SaveToolStripButton)
-        Assert.True(Reply("τίτλο της φόρμας", DialogResult.OK, "Καρτέλα ΤΕΣΤ"))
+        Assert.True(Ui.Answer("τίτλο της φόρμας", DialogResult.OK, "Καρτέλα ΤΕΣΤ"))
         Dim template = AppDir & "clientforms/Καρτέλα ΤΕΣΤ.rtf"
         Assert.True(SpinWait.SpinUntil(Function() File.Exists(template), 5000))
         Ui.Run(Sub() p.Close())
@@ -388,7 +382,7 @@ Public Class ToolsTests
 
         Ui.Run(Sub() main.GetType().GetMethod("UsersContextMenuStrip_Opening", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {main.UsersContextMenuStrip, New ComponentModel.CancelEventArgs()}))
         Click(Function() main.UserActions_ClientFormsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Καρτέλα ΤΕΣΤ"))
-        Reply("Αποτυχία", DialogResult.OK, seconds:=3)
+        Ui.Answer("Αποτυχία", DialogResult.OK, seconds:=3)
         Dim printed = Settled(Function() File.ReadAllText(AppDir & "tmp.rtf"))
         Assert.Contains("AFM: 099887768", printed)
         Assert.Contains("[AFM]", File.ReadAllText(template))
@@ -458,8 +452,8 @@ Public Class ToolsTests
                                                    x.OK.PerformClick()
                                                End Sub, Sub()
                                                             Pick("1")
-                                                            Assert.True(Reply("Θέλετε να διαγραφεί το αρχικό", DialogResult.No))
-                                                            Assert.True(Reply("ολοκληρώθηκε", DialogResult.OK))
+                                                            Assert.True(Ui.Answer("Θέλετε να διαγραφεί το αρχικό", DialogResult.No))
+                                                            Assert.True(Ui.Answer("ολοκληρώθηκε", DialogResult.OK))
                                                         End Sub)
         Dim first = Settled(Function() HeatInvoicesInfo.Single())
         Dim copied = AppDir & "HeatInvoices/" & first.Year & "_Α-17.pdf"
@@ -491,7 +485,7 @@ Public Class ToolsTests
                                End Function))
         SelectRow(h.HeatInvoicesListView, "0", 10)
         Click(Function() h.HeatInvoices_DeleteToolStripButton)
-        Assert.True(Reply("διαγράψετε τις επιλεγμένες", DialogResult.Yes))
+        Assert.True(Ui.Answer("διαγράψετε τις επιλεγμένες", DialogResult.Yes))
         Assert.Equal(1, Settled(Function() h.HeatInvoicesListView.Items.Count))
         PassMePlease = "" : ImportAll()
         Assert.Equal("Α-18", HeatInvoicesInfo.Single().InvoiceNumber)
@@ -513,7 +507,7 @@ Public Class ToolsTests
                                Return s.ServicesListView.Items.Count
                            End Function)
         Click(Function() s.ServiceDetails_OKToolStripButton)
-        Assert.True(Reply("Σε ποια σειρά", DialogResult.OK, "0"))
+        Assert.True(Ui.Answer("Σε ποια σειρά", DialogResult.OK, "0"))
         Assert.Equal(count + 1, Settled(Function() s.ServicesListView.Items.Count))
         Ui.Run(Sub() s.SaveToolStripButton.PerformClick())
         Assert.Contains("Tag=""Test_Tools""", File.ReadAllText(AppDir & "services_new.dat"))
@@ -539,8 +533,8 @@ Public Class ToolsTests
                    c.CommandsEdit_LoginComboBox.SelectedItem = "AADE"
                End Sub)
         Click(Function() c.CommandsEdit_SaveToolStripButton)
-        Assert.True(Reply("Γράψτε ένα όνομα υπηρεσίας", DialogResult.OK, "Test_Tools"))
-        Assert.True(Reply("αποθηκεύτηκε επιτυχώς", DialogResult.OK))
+        Assert.True(Ui.Answer("Γράψτε ένα όνομα υπηρεσίας", DialogResult.OK, "Test_Tools"))
+        Assert.True(Ui.Answer("αποθηκεύτηκε επιτυχώς", DialogResult.OK))
         Assert.Contains("Test_Tools", Settled(Function() c.FilesListBox.Items.Cast(Of String).ToList()))
         ImportCommandsSet("Test_Tools")
         Assert.Equal("AADE Γράψτε τον ΑΦΜ action field:AFM", CommandsSettings_TypeLoginRequired & " " & String.Join(" ", ActiveCommandSet.Select(Function(x) x.CommandDescription & " " & x.CommandType & " " & x.CommandGo)))
@@ -552,7 +546,7 @@ Public Class ToolsTests
     Public Sub ServicesPackageVersionIsSet()
         Dim main = Ui.Run(Function() F.MainWindow)
         Click(Function() main.AdminTools_SetDatabaseVersionToolStripMenuItem)
-        Assert.True(Reply("έκδοσης υπηρεσιών", DialogResult.OK, "7"))
+        Assert.True(Ui.Answer("έκδοσης υπηρεσιών", DialogResult.OK, "7"))
         Assert.Contains("έκδοση υπηρεσιών 5.007", Settled(Function() main.Text))
         Assert.Equal(7, CommandsSettings_PackageVersion)
     End Sub
@@ -562,8 +556,8 @@ Public Class ToolsTests
     Public Sub ServicesPackageIsBuilt()
         File.Delete(AppDir & "sp.zip")
         Click(Function() F.MainWindow.AdminTools_CreateServicesUpdateFileToolStripMenuItem)
-        Assert.True(Reply("ολοκληρώθηκε", DialogResult.OK))
-        Reply("Αποτυχία", DialogResult.OK, seconds:=3) ' explorer.exe is not to be had here
+        Assert.True(Ui.Answer("ολοκληρώθηκε", DialogResult.OK))
+        Ui.Answer("Αποτυχία", DialogResult.OK, seconds:=3) ' explorer.exe is not to be had here
         Using zip = IO.Compression.ZipFile.OpenRead(AppDir & "sp.zip")
             Dim names = zip.Entries.Select(Function(e) e.FullName).ToList()
             Assert.Contains("services_new.dat", names)
@@ -592,10 +586,10 @@ Public Class ToolsTests
         B.MobilePhone = "6900000000"
         Dim main = Selected("099887768")
         Click(Function() main.AdminTools_CopyNameToolStripMenuItem)
-        Assert.True(Reply("αντιγράφηκε επιτυχώς", DialogResult.OK))
+        Assert.True(Ui.Answer("αντιγράφηκε επιτυχώς", DialogResult.OK))
         Assert.Equal("ΝΙΚΟΛΑΟΥ ΜΑΡΙΑ", Settled(Function() Clipboard.GetText()))
         Click(Function() main.AdminTools_TransferMTFAdminToolsToolStripMenuItem)
-        Assert.True(Reply("αντιγράφηκε επιτυχώς", DialogResult.OK))
+        Assert.True(Ui.Answer("αντιγράφηκε επιτυχώς", DialogResult.OK))
         Assert.Equal("ΝΙΚΟΛΑΟΥ|ΜΑΡΙΑ|099887768|01017512342|6900000000|a@example.com|ΑΒ123456", Settled(Function() Clipboard.GetText()))
     End Sub
 End Class
