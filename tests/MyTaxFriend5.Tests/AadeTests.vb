@@ -33,6 +33,7 @@ Public Class AadeTests
                 End Sub)
         Assert.True(Ui.Answer("θα αντικατασταθούν", DialogResult.Yes))
         Assert.True(Ui.Answer("Δεν βρέθηκαν πληροφορίες επιχείρησης", DialogResult.OK, seconds:=30))
+        Thread.Sleep(2000) ' the message box's modal loop ends before the next click
 
         ' Without the special access codes the card refuses before asking the service.
         CommandsSettings_AADEBI_Username = ""
