@@ -130,8 +130,11 @@ Public Class ErganiDypaGemiTests
         Assert.Empty(Rows(k.KartaErgasiasListView)) ' the default filter is this month; the data are of 2025
         Act(Sub() k.StartProcedure_ActiveWorkersToolStripButton.PerformClick())
         Assert.True(File.Exists(Cards & "123456783_active.xlsx"))
-        Act(Sub() k.Calendar_YearToolStripComboBox.SelectedItem = 2025)
-        Has(Act(Sub() k.Calendar_MonthToolStripComboBox.SelectedIndex = 1, "για αυτό τον μήνα"), "για αυτό τον μήνα")
+        Act(Sub()
+                k.Calendar_YearToolStripComboBox.SelectedItem = 2025
+                k.Calendar_MonthToolStripComboBox.SelectedIndex = 1
+            End Sub)
+        Act(Sub() k.Calendar_UpdateFromErganiToolStripButton.PerformClick())
         Assert.True(File.Exists(Cards & "123456783_calendar_2025_02.xlsx"))
 
         Act(Sub() k.Filter_DateOptionsComboBox.SelectedIndex = 0) ' ΟΛΑ
