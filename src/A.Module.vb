@@ -45,9 +45,10 @@ Partial Module MyTaxFriendModule
                             ' file with Version 0 or 1 loads every client without it, for example
                             ' Version="1" skips it and Version="2" applies it.
                             DatabaseVersion = GetByteValueOrZero(xmlinfo.GetAttribute("Version"), 0)
-                            ' The Access value is kept encrypted here and decrypted only when the
-                            ' first UserInfo is reached.
+                            ' The Access value is kept encrypted; the data key is decrypted from it
+                            ' here, so a file with no client yet gives the key that the card uses.
                             IntroCodeCrypt = xmlinfo.GetAttribute("Access")
+                            If PassMePlease = "" Then PassMePlease = DecryptLog(IntroCodeCrypt)
                             YDText = xmlinfo.GetAttribute("YDText")
                             EksousiodotisiText = xmlinfo.GetAttribute("ExousiodotisiText")
                             EksousiodotisiPerson = xmlinfo.GetAttribute("ExousiodotisiPerson")

@@ -28,6 +28,8 @@ Partial Public Class DocumentsPDF
         DocsYD_TextTextBox.Text = ""
         DocsAADEEksousiodotisi_ActiveClientTextBox.Text = ""
         DocsAADEEksousiodotisi_ActiveClientTextBox.Tag = ""
+        DocsAADEEksousiodotisi_ActiveClientOtherPersonTextBox.Text = ""
+        DocsAADEEksousiodotisi_ActiveClientOtherPersonTextBox.Tag = ""
         DocsAADEEksousiodotisi_ForOtherCheckBox.Checked = False
         AADEEksousiodotisiDetailsOtherPersonGroupBox.Enabled = False
         DocsAADEEksousiodotisi_KeyDeliverCheckBox.Checked = False

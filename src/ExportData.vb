@@ -250,7 +250,8 @@ Public Class ExportData
                 'write the users data
                 For j = 0 To MainWindow.MainUsersListView.SelectedItems.Count - 1
                     For i = 0 To ExportFieldsListView.Items.Count - 1
-                        Worksheet.Cell(j + 2, i + 1).Value = GetFieldInfo(ExportFieldsListView.Items(i).SubItems(1).Text, UsersInfo(CInt(MainWindow.MainUsersListView.SelectedItems(j).Text)))
+                        ' SetValue keeps the text as text (Value would turn an AMKA such as 05051503455 into a number).
+                        Worksheet.Cell(j + 2, i + 1).SetValue(GetFieldInfo(ExportFieldsListView.Items(i).SubItems(1).Text, UsersInfo(CInt(MainWindow.MainUsersListView.SelectedItems(j).Text))))
                     Next
                 Next
 

@@ -121,6 +121,9 @@ Public Class LoginForm
         'Delete the database file
         Try
             My.Computer.FileSystem.DeleteFile(RealDirectoryPath() & "mtf4.dat")
+            'The AADE special codes in the settings are encrypted with the forgotten pass code: delete them too
+            CommandsSettings_AADEBI_Username = "" : CommandsSettings_AADEBI_Password = ""
+            ExportSettings()
             MsgBox("Η διαδικασία ολοκληρώθηκε επιτυχώς. Θα γίνει επανεκκίνηση της εφαρμογής.", MsgBoxStyle.Information, "Επιτυχία")
 
             'Restart the program

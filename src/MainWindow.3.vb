@@ -346,8 +346,10 @@ Partial Public Class MainWindow
             Cursor = Cursors.Default
             MsgBox(ex.Message, vbCritical, "Αποτυχία")
         End Try
-        ' The list is refilled on both success and failure so it matches UsersInfo.
+        ' The lists are refilled on both success and failure so they match UsersInfo (the checks
+        ' list keeps client indices).
         FillUsersList(UserActions_SearchToolStripTextBox.Text, UserActions_ShowAllToolStripButton.Checked)
+        FillUsersMessagesList()
         Cursor = Cursors.Default
     End Sub
 

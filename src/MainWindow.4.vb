@@ -281,7 +281,10 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub SettingsAndSystem_SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingsAndSystem_SettingsToolStripMenuItem.Click
-        If Settings.ShowDialog() = Windows.Forms.DialogResult.OK Then UpdateCategoriesToolStripButton()
+        If Settings.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            SetUserColumnsString() ' the columns chosen in Settings are what a resize applies again
+            UpdateCategoriesToolStripButton()
+        End If
     End Sub
 
     Private Sub SettingsAndSystem_RestoreToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingsAndSystem_RestoreToolStripMenuItem.Click

@@ -38,10 +38,10 @@ Partial Module MyTaxFriendModule
         Public Description As String
         Public Year As String
         Public InsuranceCompany As String
-        Public InsuranceEndDate As Date
+        Public InsuranceEndDate As Date = DateSerial(1900, 1, 1)
         Public CarType As String
         Public CarColor As String
-        Public Active As Boolean
+        Public Active As Boolean = True
     End Class
 
     Class DataChildren

@@ -207,11 +207,8 @@ Partial Module MyTaxFriendModule
                         MTF4File.WriteAttributeString("Foreigner_AFM", ValueEncryptedOrNot(.Item(k).Foreigner_AFM))
                         MTF4File.WriteAttributeString("WorkAddress_KAD", ValueEncryptedOrNot(.Item(k).WorkAddress_KAD))
 						MTF4File.WriteAttributeString("Categories", ValueEncryptedOrNot(.Item(k).Categories))
-						' The attribute names on this line and the next are paired with the
-						' members exactly as written. Any code that reads them back has to use the
-						' same pairing.
-						MTF4File.WriteAttributeString("PN", ValueEncryptedOrNot(.Item(k).WorkAddress_DOY))
-						MTF4File.WriteAttributeString("WorkAddressDOY", ValueEncryptedOrNot(.Item(k).PersonalNumber))
+						MTF4File.WriteAttributeString("PN", ValueEncryptedOrNot(.Item(k).PersonalNumber))
+						MTF4File.WriteAttributeString("WorkAddressDOY", ValueEncryptedOrNot(.Item(k).WorkAddress_DOY))
 						MTF4File.WriteAttributeString("WorkAddressTitle", ValueEncryptedOrNot(.Item(k).WorkAddress_Title))
 						MTF4File.WriteAttributeString("WorkAddressNomikoDescr", ValueEncryptedOrNot(.Item(k).WorkAddress_NomikoDescr))
 						MTF4File.WriteAttributeString("WorkAddressFPAActive", ValueEncryptedOrNot(.Item(k).WorkAddressFPAActive))

@@ -193,6 +193,7 @@ Partial Module MyTaxFriendModule
         thestring = thestring.Replace("ύ", "υ")
         thestring = thestring.Replace("ϋ", "υ")
         thestring = thestring.Replace("ώ", "ω")
+        thestring = thestring.Replace("ς", "σ")
         thestring = thestring.Replace(".", "")
         Return thestring
     End Function

@@ -213,7 +213,7 @@ Partial Public Class UserEdit
         ' The check date is stamped only when the run gets this far. That includes runs where
         ' single fields came back blank.
         SeleniumDriver.Quit()
-        UserEpidomaKOTInfoDateToolStripLabel.Text = GetDateStringFromDate(Date.Now, True)
+        UserEpidomaStegasiInfoDateToolStripLabel.Text = GetDateStringFromDate(Date.Now, True)
         Me.Enabled = True
         Me.Activate()
         Me.Focus()

@@ -63,6 +63,11 @@ Partial Public Class UserEdit
         UserAMKATextBox.Text = ""
         UserAMIKATextBox.Text = ""
         UserAMOAEETextBox.Text = ""
+        UserAMOGATextBox.Text = ""
+        UserAMDIASTextBox.Text = ""
+        UserNotesTextBox.Text = ""
+        UserDisabilityLevelNumericUpDown.Value = 0
+        UserDisabilityActiveCheckBox.Checked = False
 
         ' Masking is switched back on at every clear, so a password shown for the previous record
         ' is hidden for the next one.
@@ -123,6 +128,18 @@ Partial Public Class UserEdit
         FillTheListsCombobox("idtype", UserEidosTautotitasComboBox)
 
         FillTheListsCombobox("fueltype", UserEpidomaThermansiFuelTypeComboBox)
+
+        'Κατηγορίες-Ιδιότητες Χρήστη
+        With UserCategoriesCheckedListBox
+            ' The categories are rebuilt from CategoriesList on every load, so checks from
+            ' a previously shown record do not carry over.
+            .Items.Clear()
+            If CategoriesList.Count > 0 Then
+                For wish As Integer = 0 To CategoriesList.Count - 1
+                    .Items.Add(CategoriesList.Item(wish))
+                Next
+            End If
+        End With
 
         UserEmployeeBossAFMTextBox.Text = ""
         UserEmployeeBossAMKATextBox.Text = ""

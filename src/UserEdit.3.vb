@@ -183,17 +183,7 @@ Partial Public Class UserEdit
                     Next
                 End If
 
-                'Κατηγορίες-Ιδιότητες Χρήστη
-                With UserCategoriesCheckedListBox
-                    ' The categories are rebuilt from CategoriesList on every load, so checks from
-                    ' a previously shown record do not carry over.
-                    .Items.Clear()
-                    If CategoriesList.Count > 0 Then
-                        For wish As Integer = 0 To CategoriesList.Count - 1
-                            .Items.Add(CategoriesList.Item(wish))
-                        Next
-                    End If
-                End With
+                'Κατηγορίες-Ιδιότητες Χρήστη (the list is rebuilt in ClearAll)
                 If UserCategoriesCheckedListBox.Items.Count > 0 Then
                     For wish As Integer = 0 To UserCategoriesCheckedListBox.Items.Count - 1
                         ' Items are matched by their text against the record's category string, so

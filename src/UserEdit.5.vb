@@ -74,7 +74,8 @@ Partial Public Class UserEdit
             CodesOtherEdit.KleidarithmosTextBox.Text = .SelectedItems(0).SubItems(4).Text
         End With
         If CodesOtherEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then    'and then open the edit dialog
-            If CodesOtherEdit.ForeasComboBox.Text = "ΚΕΑΟ" And CodesProc_HowManyKEAO(Codes_OtherListView) = 2 Then
+            ' The row being edited is not counted: it is replaced, not added.
+            If CodesOtherEdit.ForeasComboBox.Text = "ΚΕΑΟ" And CodesProc_HowManyKEAO(Codes_OtherListView) - If(Codes_OtherListView.SelectedItems(0).Text = "ΚΕΑΟ", 1, 0) = 2 Then
                 MsgBox("Δεν μπορείτε να προσθέσετε πάνω από 2 κωδικούς ΚΕΑΟ.", MsgBoxStyle.Critical, "Υπέρβαση πλήθους κωδικών")
             Else
                 Codes_OtherListView.Sorting = SortOrder.None   'Set sort order to none before editing

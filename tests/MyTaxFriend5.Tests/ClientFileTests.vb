@@ -85,10 +85,12 @@ Public Class ClientFileTests
         Assert.False(CheckIBAN("GR1601101250000000012300696"))
     End Sub
 
-    ''' <summary>B1/C1: a new client saved from the card lands in the file; a wrong AFM is refused.</summary>
+    ''' <summary>B1/C1: a new client saved from the card lands in the file, with the Taxisnet codes, personal number
+    ''' and work DOY read back as typed, also when the file held no client at the start; a wrong AFM is refused.</summary>
     <Fact>
     Public Sub CardSavesClientAndRefusesWrongAfm()
         NewClientFile()
+        PassMePlease = "" : ImportAll() ' the start, on a file with no client yet
         Dim card As MyTaxFriend5.UserEdit = Ui.Run(Function() MyTaxFriend5.My.MyProject.Forms.UserEdit)
         Ui.Post(Sub()
                     card.ReadUserInfo(-1)
@@ -99,6 +101,8 @@ Public Class ClientFileTests
         Ui.Post(Sub()
                     card.UserAFMTextBox.Text = "123456784"
                     card.UserEponimoTextBox.Text = "ΝΕΟΣ"
+                    card.UserTaxisUsernameTextBox.Text = "neos" : card.UserTaxisPasswordTextBox.Text = "pass9"
+                    card.UserPersonalNumberTextBox.Text = "ΠΑ12345" : card.UserEpagelmaDOYTextBox.Text = "Α' ΘΕΣΣΑΛΟΝΙΚΗΣ"
                     card.OK.PerformClick()
                 End Sub)
         Assert.True(Ui.Answer("Ο ΑΦΜ δεν είναι σωστός", DialogResult.OK))
@@ -109,6 +113,7 @@ Public Class ClientFileTests
         Assert.True(SpinWait.SpinUntil(Function() Not Ui.Run(Function() card.Visible), 20000))
         PassMePlease = ""
         ImportAll()
-        Assert.Equal("ΝΕΟΣ", UsersInfo.Single(Function(u) u.AFM = "099887768").Eponimo)
+        Dim n = UsersInfo.Single(Function(u) u.AFM = "099887768")
+        Assert.Equal({"ΝΕΟΣ", "neos", "pass9", "ΠΑ12345", "Α' ΘΕΣΣΑΛΟΝΙΚΗΣ"}, {n.Eponimo, DecryptMe(n.Codes_AADE_Username), DecryptMe(n.Codes_AADE_Password), n.PersonalNumber, n.WorkAddress_DOY})
     End Sub
 End Class

@@ -218,9 +218,12 @@ Public Class ClientJobsTests
         Assert.Equal(New Date(1980, 3, 15), Reload().Single().HmerominiaGennisis)
     End Sub
 
-    ''' <summary>A5: a forgotten password wipes the client file (the restart that follows is kept from happening).</summary>
+    ''' <summary>A5: a forgotten password wipes the client file and the AADE special codes kept in settings.dat,
+    ''' encrypted with it (the restart that follows is kept from happening).</summary>
     <Fact>
     Public Sub A5_ForgottenPasswordWipesFile()
+        CommandsSettings_AADEBI_Username = EncryptMe("aadeuser") : CommandsSettings_AADEBI_Password = EncryptMe("aadepass")
+        ExportSettings()
         Dim l = Login()
         NoRestart()
         Dim done = Start(Sub() l.GetType().GetMethod("ForgotPassLinkLabel_LinkClicked", Hidden).Invoke(l, {l, Nothing}))
@@ -228,6 +231,7 @@ Public Class ClientJobsTests
         Assert.True(Ui.Answer("επανεκκίνηση", DialogResult.OK))
         Finished(done)
         Assert.False(File.Exists(AppDir & "mtf4.dat"))
+        Assert.Equal({"", ""}, File.ReadAllLines(AppDir & "settings.dat").Skip(10).Take(2))
     End Sub
 
     ''' <summary>A6: a new password re-encrypts the client's and the hospital codes; the file's access code is the new
@@ -280,7 +284,8 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>A10: the Settings window turns encrypt-all-data off (the file is rewritten in plain text) and on again;
-    ''' with save-on-exit and a new client category, the choices go to settings.dat (as on exit) and are read back.</summary>
+    ''' with save-on-exit and a new client category, the choices go to settings.dat (as on exit) and are read back. The
+    ''' list's columns chosen there (ΑΜΚΑ off and the mobile on, then back) stay when the window is resized.</summary>
     <Fact>
     Public Sub A10_SettingsWrittenAndReadBack()
         Client("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
@@ -289,6 +294,10 @@ Public Class ClientJobsTests
         For Each encrypt In {False, True}
             Dim done = Start(Sub() F.MainWindow.SettingsAndSystem_SettingsToolStripMenuItem.PerformClick())
             Assert.NotNull(Ui.WaitForm(Function(x) x Is s))
+            Ui.Run(Sub()
+                       s.UsersColumnsCheckedListBox.SetItemChecked(4, encrypt)
+                       s.UsersColumnsCheckedListBox.SetItemChecked(9, Not encrypt)
+                   End Sub)
             Ui.Post(Sub() s.Settings_AllDataEncryptedCheckBox.Checked = encrypt)
             If Not encrypt Then
                 Assert.True(Ui.Answer("ΠΡΟΣΟΧΗ", DialogResult.Yes))
@@ -301,6 +310,8 @@ Public Class ClientJobsTests
             Ui.Post(Sub() s.OK.PerformClick())
             Finished(done)
             Assert.Equal(Not encrypt, File.ReadAllText(AppDir & "mtf4.dat").Contains("ΠΑΠΑΔΟΠΟΥΛΟΣ"))
+            Press(F.MainWindow, "MainWindow_ResizeEnd")
+            Assert.Equal({encrypt, Not encrypt}, Ui.Run(Function() {F.MainWindow.MainUsersListView.Columns(5).Width > 0, F.MainWindow.MainUsersListView.Columns(10).Width > 0}))
             Ui.Run(Sub()
                        ExportSettings()
                        CommandsSettings_IsAllDataCrypt = Not encrypt : CommandsSettings_SaveOnExit = False : CategoriesList.Clear()
@@ -358,19 +369,24 @@ Public Class ClientJobsTests
         Assert.Equal("ΠΑΠΑΔΑΚΗΣ", Reload().Single().Eponimo)
     End Sub
 
-    ''' <summary>B3: Delete removes the selected client (after the question) from the list and the file.</summary>
+    ''' <summary>B3: Delete removes the selected client (after the question) from the list and the file; the checks
+    ''' list still names the client after it.</summary>
     <Fact>
     Public Sub B3_DeletesSelectedClient()
         Client("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
         Client("099887768", "ΓΕΩΡΓΙΟΥ")
+        CommandsSettings_UsersMessagesString = "099887768"
         Dim m = MainList()
-        Pick(m.MainUsersListView, "ΓΕΩΡΓΙΟΥ")
+        Ui.Run(Sub() m.FillUsersMessagesList())
+        Pick(m.MainUsersListView, "ΠΑΠΑΔΟΠΟΥΛΟΣ")
         Dim done = Start(Sub() m.UsersActions_DeleteToolStripButton.PerformClick())
         Assert.True(Ui.Answer("θα διαγράψετε", DialogResult.Yes))
         Assert.True(Ui.Answer("διαγραφή ολοκληρώθηκε", DialogResult.OK))
         Finished(done)
-        Assert.Equal({"ΠΑΠΑΔΟΠΟΥΛΟΣ"}, Names(m.MainUsersListView))
-        Assert.Equal("ΠΑΠΑΔΟΠΟΥΛΟΣ", Reload().Single().Eponimo)
+        Assert.Equal({"ΓΕΩΡΓΙΟΥ"}, Names(m.MainUsersListView))
+        Assert.Equal("ΓΕΩΡΓΙΟΥ", Ui.Run(Function() UsersInfo(CInt(m.UsersMessagesListView.Items(0).Text)).Eponimo))
+        Assert.Equal("ΓΕΩΡΓΙΟΥ", Reload().Single().Eponimo)
+        Ui.Run(Sub() m.UsersMessagesListView.Items.Clear())
     End Sub
 
     ''' <summary>B4: typing filters the list (any case and tones); erasing shows all; a category shows its clients.</summary>
@@ -382,7 +398,7 @@ Public Class ClientJobsTests
         Dim m = MainList()
         Ui.Run(Sub()
                    m.GetType().GetMethod("UpdateCategoriesToolStripButton", Hidden).Invoke(m, Nothing) ' as MainWindow_Load
-                   m.UserActions_SearchToolStripTextBox.Text = "παπαδοπούλ"
+                   m.UserActions_SearchToolStripTextBox.Text = "Παπαδόπουλος"
                End Sub)
         Assert.Equal({"ΠΑΠΑΔΟΠΟΥΛΟΣ"}, Names(m.MainUsersListView))
         Ui.Run(Sub() m.UserActions_EraseSearchToolStripButton.PerformClick())
@@ -444,15 +460,28 @@ Public Class ClientJobsTests
 #End Region
 
 #Region "C. Client card"
-    ''' <summary>C2: Clear empties the card; cancelling leaves the client as stored.</summary>
+    ''' <summary>C2: Clear empties the card; cancelling leaves the client as stored; a new card that follows
+    ''' shows none of that client's values, and its categories unticked.</summary>
     <Fact>
     Public Sub C2_ClearsCard()
-        Client("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
+        With Client("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
+            .Notes = "ΣΗΜΕΙΩΣΗ" : .AM_OGA = "1234" : .AM_DIAS = "5678" : .DisabilityLevel = 67 : .DisabilityActive = True : .Categories = "ΕΝΟΙΚΙΑ"
+        End With
+        CategoriesList.Add("ΕΝΟΙΚΙΑ")
         Dim c = OpenCard(0)
+        Dim shown = Function() Ui.Run(Function() String.Join("|", c.UserAFMTextBox.Text, c.UserEponimoTextBox.Text, c.UserTaxisUsernameTextBox.Text, c.UserNotesTextBox.Text,
+            c.UserAMOGATextBox.Text, c.UserAMDIASTextBox.Text, c.UserDisabilityLevelNumericUpDown.Value, c.UserDisabilityActiveCheckBox.Checked,
+            String.Join(",", c.UserCategoriesCheckedListBox.Items.Cast(Of String)), c.UserCategoriesCheckedListBox.CheckedItems.Count))
+        Assert.Equal("123456783|ΠΑΠΑΔΟΠΟΥΛΟΣ|papadopoulos|ΣΗΜΕΙΩΣΗ|1234|5678|67|True|ΕΝΟΙΚΙΑ|1", shown())
         Ui.Run(Sub() c.ClearToolStripButton.PerformClick())
-        Assert.Equal({"", "", ""}, Ui.Run(Function() {c.UserAFMTextBox.Text, c.UserEponimoTextBox.Text, c.UserTaxisUsernameTextBox.Text}))
+        Assert.Equal("||||||0|False|ΕΝΟΙΚΙΑ|0", shown())
         CloseCard(c)
         Assert.Equal("ΠΑΠΑΔΟΠΟΥΛΟΣ", UsersInfo.Single().Eponimo)
+        c = OpenCard(0)
+        CloseCard(c)
+        c = OpenCard(-1)
+        Assert.Equal("||||||0|False|ΕΝΟΙΚΙΑ|0", shown())
+        CloseCard(c)
     End Sub
 
     ''' <summary>C3: a person without AFM gets the next free temporary one, which the card accepts.</summary>
@@ -481,11 +510,14 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>C5/C6: a portal code and a hospital code entered through CodesOtherEdit are saved with the card,
-    ''' encrypted even when the rest of the file is plain.</summary>
+    ''' encrypted even when the rest of the file is plain; the second of two KEAO codes is edited.</summary>
     <Fact>
     Public Sub C5C6_PortalAndHospitalCodes()
         CommandsSettings_IsAllDataCrypt = False
-        Client("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
+        With Client("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
+            .Codes_KEAO_Username = EncryptMe("k1") : .Codes_KEAO_Password = EncryptMe("p1") : .Codes_KEAO_Tameio = EncryptMe("Ι.Κ.Α.")
+            .Codes_KEAO_Username2 = EncryptMe("k2") : .Codes_KEAO_Password2 = EncryptMe("p2") : .Codes_KEAO_Tameio2 = EncryptMe("Ο.Γ.Α.")
+        End With
         HospitalsNamesInfo.Add(New DataHospitalsNames With {.HospitalName = "ΕΥΑΓΓΕΛΙΣΜΟΣ"})
         Dim c = OpenCard(0), e = Ui.Run(Function() F.CodesOtherEdit)
         For Each code In {"ΕΟΠΥΥ", "ΕΥΑΓΓΕΛΙΣΜΟΣ"}
@@ -499,12 +531,22 @@ Public Class ClientJobsTests
             Ui.Post(Sub() e.OK.PerformClick())
             Finished(done)
         Next
+        Ui.Run(Sub()
+                   c.Codes_OtherListView.Handle.ToString() ' under Mono a list keeps a selection once its window exists
+                   c.Codes_OtherListView.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = "k2").Selected = True
+               End Sub)
+        Dim edit = Start(Sub() c.CodesOther_EditToolStripButton.PerformClick())
+        Assert.NotNull(Ui.WaitForm(Function(x) x Is e))
+        Ui.Run(Sub() e.UsernameTextBox.Text = "k3")
+        Ui.Post(Sub() e.OK.PerformClick())
+        Finished(edit)
         CloseCard(c, ok:=True)
         Dim text = File.ReadAllText(AppDir & "mtf4.dat")
         Assert.Contains("ΠΑΠΑΔΟΠΟΥΛΟΣ", text)
         Assert.DoesNotContain("-user", text)
         Dim u = Reload().Single()
         Assert.Equal({"ΕΟΠΥΥ-user", "ΕΟΠΥΥ-pass"}, {DecryptMe(u.Codes_EOPYY_Username), DecryptMe(u.Codes_EOPYY_Password)})
+        Assert.Equal({"k1", "k3"}, {DecryptMe(u.Codes_KEAO_Username), DecryptMe(u.Codes_KEAO_Username2)}.OrderBy(Function(x) x))
         Assert.Equal("ΕΥΑΓΓΕΛΙΣΜΟΣ-pass", DecryptMe(HospitalsInfo.Single().Password))
     End Sub
 
