@@ -4,13 +4,18 @@
 #   portal websites  https 127.0.0.1:8443  (Chrome via MTF_STANDIN_PORT, the Gecko stand-in via MTF_STANDIN_HOST)
 #   AADE RgWsPublic2 http  127.0.0.1:8445  (the program's exe.config address, rewritten here)
 #   update servers   http  127.0.0.1:8446  (the proxy that Mono's web client takes from http_proxy)
+# It also puts the stand-ins of the Windows programs that the code starts by name (stubs/windows: notepad.exe,
+# explorer.exe) on PATH, keeps Selenium's calls to chromedriver on localhost off the update proxy (no_proxy),
+# and names the person that the portal stand-in signs in where the code types codes with SendKeys
+# (MTF_STANDIN_USER, papadopoulos unless already set; the persons are in stubs/PortalServer/data/persons.xml).
 # `standins_stop` stops them.
 _root=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 _app=$(cd "${1:-$_root/build}" && pwd)
 for _p in stubs/PortalServer/PortalServer.vbproj stubs/AadeService/AadeService.vbproj stubs/UpdateServer/UpdateServer.vbproj; do
   dotnet build "$_root/$_p" -nologo -v q >/dev/null || echo "build of $_p failed"
 done
-export MTF_STANDIN_PORT=8443 MTF_STANDIN_HOST=127.0.0.1:8443 http_proxy=http://127.0.0.1:8446
+export MTF_STANDIN_PORT=8443 MTF_STANDIN_HOST=127.0.0.1:8443 http_proxy=http://127.0.0.1:8446 no_proxy=localhost,127.0.0.1
+export MTF_STANDIN_USER=${MTF_STANDIN_USER:-papadopoulos} PATH="$_root/stubs/windows:$PATH"
 bash "$_root/stubs/chrome/setup.sh" "$_app" >/dev/null
 bash "$_root/stubs/chrome/register-chrome.sh" "$_app" >/dev/null
 sed -i -e 's#https://www1.gsis.gr/#http://127.0.0.1:8445/#' -e 's#<httpsTransport#<httpTransport#' "$_app/MyTaxFriend5.exe.config"

@@ -18,10 +18,10 @@ Xvfb :77 -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 & XVFB=$!
 sleep 1
 # A window manager: D10 minimizes its Chrome window, which needs one.
 openbox >/dev/null 2>&1 & WM=$!
-export MTF_STANDIN_USER=papadopoulos # the AADE pages sign this person in (their code types with SendKeys)
 . tools/standins.sh "$T"
-# Selenium reaches chromedriver on localhost: not through the update stand-in's proxy.
-export no_proxy=localhost,127.0.0.1
+# What the program hands to the system's opener (links, documents, folders) is recorded, not opened.
+export PATH="$ROOT/tests/opener:$PATH" MTF_OPENED=/tmp/mtf-opened.txt
+rm -f "$MTF_OPENED"
 trap 'standins_stop; kill $WM $XVFB 2>/dev/null' EXIT
 # The tests run inside the runner, so the program's configuration (as the stand-ins set it) is the runner's.
 cp -f "$T/MyTaxFriend5.exe.config" "$T/xunit.console.exe.config"

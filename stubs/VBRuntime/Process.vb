@@ -3,8 +3,10 @@
 ' installed, an upstream Mono fault. Here what Mono's shell execution can't open goes to the system's opener,
 ' xdg-open, which opens URLs in the user's browser ($BROWSER where set) and files and folders with their
 ' programs; a path's backslashes (the program's RealDirectoryPath) become slashes for it. Programs started by
-' name (chrome.exe, notepad.exe) still start as before. Compiled into the program: the program's own
-' Process.Start calls, in its root namespace, reach this class before System.Diagnostics.Process.
+' name (chrome.exe, notepad.exe) start as before, their arguments read as Windows reads them: Mono parses them
+' as a shell does, where a backslash outside quotes escapes the next letter, so each is doubled to stay.
+' Compiled into the program: the program's own Process.Start calls, in its root namespace, reach this class
+' before System.Diagnostics.Process.
 Friend Class Process
 
     Public Shared Function Start(fileName As String) As System.Diagnostics.Process
@@ -16,6 +18,7 @@ Friend Class Process
     End Function
 
     Public Shared Function Start(startInfo As ProcessStartInfo) As System.Diagnostics.Process
+        startInfo.Arguments = startInfo.Arguments.Replace("\", "\\")
         Try
             Return System.Diagnostics.Process.Start(startInfo)
         Catch ex As System.ComponentModel.Win32Exception When startInfo.UseShellExecute AndAlso startInfo.Arguments = ""

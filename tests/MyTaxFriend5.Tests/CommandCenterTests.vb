@@ -5,8 +5,7 @@ Imports MyTaxFriend5.MyTaxFriendModule
 ''' <summary>
 ''' The Command Center jobs (E1-E8, D24) with the services files that ship beside the program. The app-bar
 ''' option is off (its shell32/user32 calls have no library under Mono), so the bar docks at the bottom right.
-''' Opening a URL goes to Mono's Process.Start, which finds no way to open it here: the program shows its own
-''' "Αποτυχία" message, which the tests answer. SendKeys types into the active window, which a window manager
+''' A service's URL goes to the system's opener (recorded in the test run). SendKeys types into the active window, which a window manager
 ''' would name; the tests name a form of their own (Pad) instead.
 ''' </summary>
 <Collection("Program")>
@@ -132,9 +131,8 @@ Public Class CommandCenterTests
                End Sub)
     End Sub
 
-    ''' <summary>Answers the URL opener's failure message, waits for the launch and returns the Command Center.</summary>
+    ''' <summary>Waits for the launch and returns the Command Center.</summary>
     Private Shared Function Opened(launch As Threading.ManualResetEventSlim) As MTF5_CommandCenter
-        Ui.Answer("Αποτυχία", DialogResult.OK, seconds:=5)
         Finished(launch)
         Return Ui.Run(Function() Application.OpenForms.OfType(Of MTF5_CommandCenter).Single())
     End Function
@@ -148,6 +146,7 @@ Public Class CommandCenterTests
     <Fact>
     Public Sub ServicesMenuFavouritesAndLastUsedLaunchOrRefuse()
         Dim cc = Opened(Start(Sub() Find(F.MainWindow.Main_ServicesToolStripDropDownButton.DropDownItems, "Taxisnet_Messages").PerformClick()))
+        Assert.NotNull(Ui.Opened("https://www1.aade.gr/taxisnet/mytaxisnet/"))
         Assert.Equal({"ΠΡΩΤΟΣ ΠΕΛΑΤΗΣ", "TAXISnet: Η θυρίδα μου (μηνύματα)"}, Ui.Run(Function() cc.InfoListView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()))
         Assert.Equal(3, Rows(cc))
         Assert.Equal(Screen.PrimaryScreen.WorkingArea.Size, Ui.Run(Function() New Drawing.Size(cc.Right, cc.Bottom)))
@@ -340,13 +339,13 @@ Public Class CommandCenterTests
         Ui.Run(Sub() cc.Dispose())
     End Sub
 
-    ''' <summary>waitingmessage: shows its text; link: goes to the URL opener (here its failure message).</summary>
+    ''' <summary>waitingmessage: shows its text; link: goes to the system's opener.</summary>
     <Fact>
     Public Sub ExecuteCommandShowsMessagesAndOpensLinks()
         Dim cc = Bar()
         Ui.Post(Sub() CallHidden(cc, "ExecuteCommand", "waitingmessage:Περιμένετε τη σελίδα|link:https://www.aade.gr/a:b"))
         Assert.True(Ui.Answer("Περιμένετε τη σελίδα", DialogResult.OK))
-        Assert.True(Ui.Answer("Αποτυχία", DialogResult.OK))
+        Assert.NotNull(Ui.Opened("https://www.aade.gr/a:b"))
         Ui.Run(Sub() cc.Dispose())
     End Sub
 

@@ -7,8 +7,8 @@ Imports MyTaxFriend5.MyTaxFriendModule
 ''' <summary>
 ''' H1-H10: ▸Έντυπα for the client selected in the main list opens DocumentsPDF (ClearAll, FillSavedInfo);
 ''' a form is chosen from its menus, its tab filled (person and plate pickers through SelectFromList) and OK
-''' writes docs\&lt;date&gt;-&lt;LABEL&gt; [Surname Name].pdf, read back here with PDFsharp. Opening a file or folder
-''' goes to Mono's Process.Start, which here throws "Cannot find the specified file": the program says "Αποτυχία".
+''' writes docs\&lt;date&gt;-&lt;LABEL&gt; [Surname Name].pdf, read back here with PDFsharp. A file or folder opened
+''' goes to the system's opener (recorded in the test run).
 ''' </summary>
 Public Class DocumentsTests
     Inherits ProgramTest
@@ -125,9 +125,9 @@ Public Class DocumentsTests
     Private Function Write(label As String, Optional open As Boolean = False) As Dictionary(Of String, String)
         Dim ok = Click(Sub() D.OKToolStripButton.PerformClick())
         Assert.True(Ui.Answer("Έντυπο δημιουργήθηκε", If(open, DialogResult.Yes, DialogResult.No)))
-        If open Then Assert.True(Ui.Answer("Αποτυχία", DialogResult.OK))
         Done(ok)
         Dim written = Directory.GetFiles(Docs).Except(Before).Single(Function(f) f.EndsWith("-" & label & " [" & A.FullName & "].pdf"))
+        If open Then Assert.Equal(written.Replace("\", "/"), Ui.Opened(Path.GetFileName(written)))
         Assert.Matches("^\d{14}-" & Regex.Escape(label), Path.GetFileName(written))
         Dim values As New Dictionary(Of String, String)
         Dim doc = PdfSharp.Pdf.IO.PdfReader.Open(written, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
@@ -161,21 +161,26 @@ Public Class DocumentsTests
         Assert.Equal(B.Index, EksousiodotisiPersonID)
     End Sub
 
-    ''' <summary>H3, H4: the AADE authorisations (same tab): authorised person, third party and key delivery.</summary>
-    <Theory>
-    <InlineData("DocsAADE_EksousiodotisiAFMToolStripMenuItem", "ΑΑΔΕ-ΑΦΜ", "onomaterponimo")>
-    <InlineData("DocsAADE_EksousiodotisiKleidarithmosToolStripMenuItem", "ΑΑΔΕ ΚΛΕΙΔΑΡΙΘΜΟΣ", "onomateponimo")>
-    Public Sub AadeAuthorisations(menu As String, label As String, nameField As String)
-        Open(menu)
-        Pick(Sub() D.DocsAADEEksousiodotisi_SelectToolStripButton.PerformClick(), B.Index)
-        Ui.Run(Sub()
-                   D.DocsAADEEksousiodotisi_ForOtherCheckBox.Checked = True : D.DocsAADEEksousiodotisi_KeyDeliverCheckBox.Checked = True
-               End Sub)
-        Pick(Sub() D.DocsAADEEksousiodotisi_SelectOtherPersonToolStripButton.PerformClick(), C.Index)
-        Dim v = Write(label)
-        Assert.Equal({A.FullName, "ΑΒ123456", "ΔΗΜΗΤΡΙΟΥ ΜΑΡΙΑ", B.AFM, "ΝΙΚΟΛΑΟΥ ΠΕΤΡΟΣ", "/yes", "/yes"},
-                     {v(nameField), v("id"), v("eksousiodotimenos_onomateponimo"), v("eksousiodotimenos_afm"), v("ekmerous_onomateponimo"), v("ekmerousbutton"), v("kleidarithmosyes")})
-        Assert.Equal(B.Index, Ui.Run(Function() D.DocsAADEEksousiodotisi_ActiveClientTextBox.Tag))
+    ''' <summary>H3, H4: the AADE authorisations (same tab): authorised person, third party and key delivery; the one
+    ''' written next in the window opened again, without a third party, names none.</summary>
+    <Fact>
+    Public Sub AadeAuthorisations()
+        For Each form In {({"DocsAADE_EksousiodotisiAFMToolStripMenuItem", "ΑΑΔΕ-ΑΦΜ", "onomaterponimo", "ΝΙΚΟΛΑΟΥ ΠΕΤΡΟΣ"}),
+                          ({"DocsAADE_EksousiodotisiKleidarithmosToolStripMenuItem", "ΑΑΔΕ ΚΛΕΙΔΑΡΙΘΜΟΣ", "onomateponimo", ""})}
+            Open(form(0))
+            Pick(Sub() D.DocsAADEEksousiodotisi_SelectToolStripButton.PerformClick(), B.Index)
+            Ui.Run(Sub() D.DocsAADEEksousiodotisi_KeyDeliverCheckBox.Checked = True)
+            If form(3) <> "" Then
+                Ui.Run(Sub() D.DocsAADEEksousiodotisi_ForOtherCheckBox.Checked = True)
+                Pick(Sub() D.DocsAADEEksousiodotisi_SelectOtherPersonToolStripButton.PerformClick(), C.Index)
+            End If
+            Dim v = Write(form(1))
+            Assert.Equal({A.FullName, "ΑΒ123456", "ΔΗΜΗΤΡΙΟΥ ΜΑΡΙΑ", B.AFM, form(3), If(form(3) = "", "/Off", "/yes"), "/yes"},
+                         {v(form(2)), v("id"), v("eksousiodotimenos_onomateponimo"), v("eksousiodotimenos_afm"), v("ekmerous_onomateponimo"), v("ekmerousbutton"), v("kleidarithmosyes")})
+            Assert.Equal(B.Index, Ui.Run(Function() D.DocsAADEEksousiodotisi_ActiveClientTextBox.Tag))
+            Ui.Run(Sub() D.DialogResult = DialogResult.Cancel)
+            Assert.True(Threading.SpinWait.SpinUntil(Function() Not Ui.Run(Function() D.Visible), 10000))
+        Next
     End Sub
 
     ''' <summary>H5: Δ210 with a related person and relation; with a tax representative his address is used.</summary>
@@ -225,7 +230,7 @@ Public Class DocumentsTests
         Assert.True(Ui.Answer("περιγραφή", DialogResult.OK, "ΠΡΟΓΡΑΜΜΑΤΙΣΜΟΣ"))
         Done(added)
         Dim link = Click(Sub() D.DocsAADED211_KADAnazitisiToolStripLabel.PerformClick())
-        Assert.True(Ui.Answer("Αποτυχία", DialogResult.OK))
+        Assert.NotNull(Ui.Opened("https://www.taxheaven.gr/codes/kad2026"))
         Done(link)
         Dim v = Write("ΕΝΤΥΠΟ Δ211")
         Assert.Equal({"05", "03", "2026", A.AFM, "ΠΑΠΑΔΟΠΟΥΛΟΣ", "ΙΩΑΝΝΗΣ", "ΤΣΙΜΙΣΚΗ", "6971234567", "47.11.10.01. - ΛΙΑΝΙΚΟ ΕΜΠΟΡΙΟ", "56.10.11.01. - ΕΣΤΙΑΤΟΡΙΟ",
@@ -291,11 +296,11 @@ Public Class DocumentsTests
         Assert.Empty(Directory.GetFiles(Docs).Except(Before))
     End Sub
 
-    ''' <summary>H10: ▸Έντυπα▸show documents hands the docs folder to Process.Start; under Mono here it fails and the program says so.</summary>
+    ''' <summary>H10: ▸Έντυπα▸show documents hands the docs folder to the system's opener.</summary>
     <Fact>
     Public Sub DocsFolderOpens()
         Dim shown = Documents(Function(w) w.Documents_ShowAllToolStripMenuItem)
-        Assert.True(Ui.Answer("Αποτυχία", DialogResult.OK))
+        Assert.Equal(Docs.Replace("\", "/"), Ui.Opened("/docs"))
         Done(shown)
     End Sub
 End Class

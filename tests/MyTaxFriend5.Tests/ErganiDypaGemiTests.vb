@@ -274,7 +274,7 @@ Public Class ErganiDypaGemiTests
         Finally
             For Each p In Directory.GetDirectories("/proc").Where(Function(d) Path.GetFileName(d).All(AddressOf Char.IsDigit))
                 Try
-                    If File.ReadAllText(p & "/comm").StartsWith("chrom") AndAlso File.ReadAllText(p & "/environ").Contains("XDG_CONFIG_HOME=" & profile & vbNullChar) Then Process.GetProcessById(CInt(Path.GetFileName(p))).Kill()
+                    If File.ReadAllText(p & "/comm").StartsWith("chrom") AndAlso File.ReadAllText(p & "/environ").Contains("XDG_CONFIG_HOME=" & profile & vbNullChar) Then Diagnostics.Process.GetProcessById(CInt(Path.GetFileName(p))).Kill()
                 Catch
                 End Try
             Next

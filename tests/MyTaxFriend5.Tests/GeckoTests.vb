@@ -188,8 +188,7 @@ Public Class GeckoTests
             Assert.NotNull(Ui.WaitForm(Function(f) TypeOf f Is Admin_TestBrowser AndAlso App.Admin_TestBrowser.TestingGeckoWebBrowser.DocumentTitle = "Σύνδεση Χρήστη"))
             Ui.Post(Sub() App.Admin_TestBrowser.Info_SaveToolStripButton.PerformClick())
             Assert.True(Ui.Answer("Όνομα αρχείου", DialogResult.OK, "geckotest"))
-            ' The saved file goes to the system's opener; where there is none, the program says so.
-            Ui.Answer("Αποτυχία", DialogResult.OK, seconds:=3)
+            Assert.NotNull(Ui.Opened("/orders-geckotest.txt")) ' the saved file, in the system's opener
             Dim lines = IO.File.ReadAllLines(file)
             Assert.Equal({"Σύνδεση - TAXISnet", "Σύνδεση Χρήστη", "Σύνδεση - TAXISnet", "Σύνδεση Χρήστη"},
                          lines.Where(Function(l) l.StartsWith("DOCUMENT TITLE: ")).Select(Function(l) l.Substring(16)).ToArray())

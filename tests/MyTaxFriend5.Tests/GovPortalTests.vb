@@ -30,7 +30,7 @@ Public Class GovPortalTests
         MyBase.Dispose()
         If Card IsNot Nothing Then Ui.Run(Sub() Card.Dispose())
         For Each id In Chromes().Except(ChromesBefore)
-            Try : Process.GetProcessById(id).Kill() : Catch : End Try
+            Try : Diagnostics.Process.GetProcessById(id).Kill() : Catch : End Try
         Next
         Ui.Run(Sub()
                    For i = 0 To Fields.Length - 1
@@ -53,7 +53,7 @@ Public Class GovPortalTests
             Try : s = File.ReadAllText(d & "/stat") : Catch : Continue For : End Try
             procs(id) = Tuple.Create(CInt(s.Substring(s.LastIndexOf(")"c) + 2).Split(" "c)(1)), s.Substring(s.IndexOf("("c) + 1, s.LastIndexOf(")"c) - s.IndexOf("("c) - 1))
         Next
-        Dim mine As New HashSet(Of Integer) From {Process.GetCurrentProcess().Id}
+        Dim mine As New HashSet(Of Integer) From {Diagnostics.Process.GetCurrentProcess().Id}
         For i = 1 To 20
             If Not procs.Where(Function(p) mine.Contains(p.Value.Item1) AndAlso mine.Add(p.Key)).ToList().Any() Then Exit For
         Next
@@ -210,8 +210,8 @@ Public Class GovPortalTests
     End Sub
 
     ''' <summary>D12 (myErgani) and D14–D17 (OPEKA): without a Taxisnet user name (and, for OPEKA, an AMKA) nothing
-    ''' starts; papadopoulos's employer or latest application fills the card; nikolaou, who has none, gets the
-    ''' portal's "not found".</summary>
+    ''' starts; papadopoulos's employer or latest application fills the card (an OPEKA check stamps its own tab's
+    ''' check date); nikolaou, who has none, gets the portal's "not found".</summary>
     <Theory>
     <InlineData("BossGetFromErganiToolStripButton", False, "Δεν βρέθηκε κάποιος εργοδότης",
                 "UserEmployeeBossNameTextBox=ΑΛΦΑ ΤΕΧΝΙΚΗ Α.Ε.|UserEmployeeBossAFMTextBox=099887768|UserEmployeeBossAMETextBox=1002003004|UserEmployeeBossStartDateDateTimePicker=01/09/2021")>
@@ -234,6 +234,7 @@ Public Class GovPortalTests
         SignIn(c, "papadopoulos", "pass1", "15038012348")
         Assert.Empty(Act(c, button))
         Holds(found, c)
+        If needsAmka Then Assert.NotEqual("", Ui.Run(Function() CType(GetType(UserEdit).GetProperty(button.Replace("GetOPEKAToolStripButton", "InfoDateToolStripLabel"), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(c), ToolStripItem).Text))
         SignIn(c, "nikolaou", "pass2", "22078504564")
         Has(Act(c, button), notFound)
     End Sub

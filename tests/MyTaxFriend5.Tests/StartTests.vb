@@ -23,8 +23,7 @@ Public Class StartTests
         Assert.Equal(Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterAllFormsClose, appType.GetProperty("ShutdownStyle", Hidden).GetValue(app))
 
         Ui.Post(Sub() mainForm.Show())
-        ' The tutorial link goes to the system's opener; where there is none, the program says so.
-        Ui.Answer("Αποτυχία", DialogResult.OK, seconds:=5)
+        Assert.NotNull(Ui.Opened("https://www.tutorial.example/getting-started/")) ' the tutorial link, in the system's opener
         Assert.True(Ui.Answer("μεταφέρετε", DialogResult.No))
         Assert.True(Ui.Answer("ορίστε κωδικό", DialogResult.OK, "1234"))
         Assert.True(Ui.Answer("Γράψτε ξανά", DialogResult.OK, "1234"))

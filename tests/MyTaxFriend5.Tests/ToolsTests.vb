@@ -319,7 +319,7 @@ Public Class ToolsTests
     End Sub
 
     ''' <summary>B9: the selected clients' chosen fields go to a CSV file and to an .xlsx workbook (read back with ClosedXML).
-    ''' The program then opens the file, which xdg-open cannot do here: its failure message is answered.</summary>
+    ''' The program then hands each file to the system's opener.</summary>
     <Fact>
     Public Sub SelectedClientsAreExportedToCsvAndExcel()
         Dim main = Selected("099887768", "123456783"), csv = Path.Combine(Path.GetTempPath(), "export.csv"), xlsx = Path.ChangeExtension(csv, ".xlsx")
@@ -333,17 +333,17 @@ Public Class ToolsTests
             Click(Function() If(target = csv, x.DoExport_CSVToolStripButton, x.DoExport_XSLXToolStripButton))
             SaveAs(target)
             Assert.True(Reply("Εξαγωγή δεδομένων ολοκληρώθηκε", DialogResult.OK))
-            Reply("Αποτυχία", DialogResult.OK, seconds:=3)
+            Assert.Equal(target, Ui.Opened(target))
         Next
         Assert.Equal({"""ΑΦΜ"",""Επώνυμο""", """099887768"",""ΝΙΚΟΛΑΟΥ""", """123456783"",""ΠΑΠΑΔΟΠΟΥΛΟΣ"""}, File.ReadAllLines(csv))
         Using book As New ClosedXML.Excel.XLWorkbook(xlsx)
-            Assert.Equal("ΑΦΜ Επώνυμο 123456783 ΠΑΠΑΔΟΠΟΥΛΟΣ", String.Join(" ", {"A1", "B1", "A3", "B3"}.Select(Function(c) book.Worksheet(1).Cell(c).GetString())))
+            Assert.Equal("ΑΦΜ Επώνυμο 099887768 ΝΙΚΟΛΑΟΥ", String.Join(" ", {"A1", "B1", "A2", "B2"}.Select(Function(c) book.Worksheet(1).Cell(c).GetString()))) ' the AFM kept as text
         End Using
         File.Delete(csv) : File.Delete(xlsx)
     End Sub
 
     ''' <summary>B10/B11: a template with a field placeholder is saved under clientforms\; printing it from the list's menu
-    ''' for the selected client writes tmp.rtf with the placeholder filled (opening it fails here, as in B9).</summary>
+    ''' for the selected client writes tmp.rtf with the placeholder filled and hands it to the system's opener.</summary>
     <Fact>
     Public Sub DataSheetTemplateIsFilledForTheSelectedClient()
         Dim main = Selected("099887768"), template = AppDir & "clientforms/Καρτέλα ΤΕΣΤ.rtf"
@@ -361,7 +361,7 @@ Public Class ToolsTests
         Ui.Run(Sub() p.Close())
         Ui.Run(Sub() main.GetType().GetMethod("UsersContextMenuStrip_Opening", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {main.UsersContextMenuStrip, New ComponentModel.CancelEventArgs()}))
         Click(Function() main.UserActions_ClientFormsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Καρτέλα ΤΕΣΤ"))
-        Reply("Αποτυχία", DialogResult.OK, seconds:=3)
+        Assert.NotNull(Ui.Opened("/tmp.rtf"))
         Assert.Contains("AFM: 099887768", Settled(Function() File.ReadAllText(AppDir & "tmp.rtf")))
         Assert.Contains("AFM: [AFM]", File.ReadAllText(template))
         File.Delete(template) : File.Delete(AppDir & "tmp.rtf")
@@ -462,7 +462,7 @@ Public Class ToolsTests
     End Sub
 
     ''' <summary>K1: a copied service with a new tag and title is appended and saved to services_new.dat, and the main
-    ''' window's Services menu is rebuilt with it.</summary>
+    ''' window's Services menu is rebuilt with it; the change log opens in notepad.exe (its stand-in hands it to the opener).</summary>
     <Fact>
     Public Sub ServicesListIsEditedAndMenuRebuilt()
         Dim main = Ui.Run(Function() F.MainWindow)
@@ -482,6 +482,8 @@ Public Class ToolsTests
         Assert.Contains("Tag=""Test_Tools""", File.ReadAllText(AppDir & "services_new.dat"))
         Assert.Contains("Δοκιμαστική υπηρεσία", Ui.Run(Function() main.Main_ServicesToolStripDropDownButton.DropDownItems.OfType(Of ToolStripMenuItem).
             First(Function(g) g.Text = s.ServicesListView.Items(0).Text).DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToList()))
+        Ui.Post(Sub() s.Services_ShowLogFileToolStripButton.PerformClick())
+        Assert.NotNull(Ui.Opened("/services/0.mco"))
         File.WriteAllBytes(AppDir & "services_new.dat", SavedFiles(2))
         Ui.Run(Sub() main.CreateServicesMenu())
     End Sub
@@ -519,14 +521,14 @@ Public Class ToolsTests
         Assert.Equal(7, CommandsSettings_PackageVersion)
     End Sub
 
-    ''' <summary>K7: sp.zip holds the services lists, the templates and the step files (the program then starts
-    ''' explorer.exe, which is not to be had here: its failure message is answered).</summary>
+    ''' <summary>K7: sp.zip holds the services lists, the templates and the step files; explorer.exe (its stand-in)
+    ''' then opens the folder that holds it.</summary>
     <Fact>
     Public Sub ServicesPackageIsBuilt()
         File.Delete(AppDir & "sp.zip")
         Click(Function() F.MainWindow.AdminTools_CreateServicesUpdateFileToolStripMenuItem)
         Assert.True(Reply("ολοκληρώθηκε", DialogResult.OK))
-        Reply("Αποτυχία", DialogResult.OK, seconds:=3)
+        Assert.Equal(AppDir.Replace("\", "/").TrimEnd("/"c), Ui.Opened(AppDir.Replace("\", "/").TrimEnd("/"c)))
         Using zip = IO.Compression.ZipFile.OpenRead(AppDir & "sp.zip")
             Assert.Empty({"services_new.dat", "services.dat", "templates\yd.pdf", "services\0.mco"}.Except(zip.Entries.Select(Function(e) e.FullName)))
         End Using

@@ -70,6 +70,25 @@ Public Module Ui
         Return True
     End Function
 
+    ''' <summary>Where the system's opener of the test run (tests/opener/xdg-open, first on its PATH) records its targets.</summary>
+    Public ReadOnly OpenerLog As String = If(Environment.GetEnvironmentVariable("MTF_OPENED"), "/tmp/mtf-opened.txt")
+
+    ''' <summary>Waits until the opener was given a target that holds part (a path with slashes), and returns it;
+    ''' what it recorded up to there is taken.</summary>
+    Public Function Opened(part As String, Optional seconds As Integer = 10) As String
+        Dim log = OpenerLog, until = DateTime.Now.AddSeconds(seconds)
+        Do While DateTime.Now < until
+            Dim lines = If(IO.File.Exists(log), IO.File.ReadAllLines(log), {})
+            Dim hit = Array.FindIndex(lines, Function(l) l.Contains(part))
+            If hit >= 0 Then
+                IO.File.WriteAllLines(log, lines.Skip(hit + 1))
+                Return lines(hit)
+            End If
+            Thread.Sleep(100)
+        Loop
+        Return Nothing
+    End Function
+
     ''' <summary>Cancels every modal dialog still open (a failed test must not block the next one).</summary>
     Public Sub CloseDialogs()
         For i As Integer = 1 To 20
@@ -97,6 +116,10 @@ End Module
 <Collection("Program")>
 Public MustInherit Class ProgramTest
     Implements IDisposable
+
+    Public Sub New()
+        IO.File.Delete(Ui.OpenerLog) ' what the opener was given starts anew
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Ui.CloseDialogs()
