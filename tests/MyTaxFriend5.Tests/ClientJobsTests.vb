@@ -310,7 +310,7 @@ Public Class ClientJobsTests
             Ui.Post(Sub() s.OK.PerformClick())
             Finished(done)
             Assert.Equal(Not encrypt, File.ReadAllText(AppDir & "mtf4.dat").Contains("ΠΑΠΑΔΟΠΟΥΛΟΣ"))
-            Press(F.MainWindow, "MainWindow_ResizeEnd")
+            Press(Ui.Run(Function() F.MainWindow), "MainWindow_ResizeEnd")
             Assert.Equal({encrypt, Not encrypt}, Ui.Run(Function() {F.MainWindow.MainUsersListView.Columns(5).Width > 0, F.MainWindow.MainUsersListView.Columns(10).Width > 0}))
             Ui.Run(Sub()
                        ExportSettings()
