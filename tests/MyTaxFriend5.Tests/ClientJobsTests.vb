@@ -17,7 +17,6 @@ Public Class ClientJobsTests
     Private Shared ReadOnly MonoPath As FieldInfo = GetType(Form).Assembly.GetType("System.MonoToolsLocator").GetField("Mono")
     Private Shared ReadOnly MonoWas As Object = MonoPath.GetValue(Nothing)
     Private Shared Crash As Exception
-    Private ReadOnly Fields As FieldInfo() = GetType(MyTaxFriendModule).GetFields(BindingFlags.Public Or BindingFlags.Static).Where(Function(x) Not x.IsInitOnly).ToArray()
     Private ReadOnly Saved As Object(), Before As String(), Kept As New Dictionary(Of String, Byte())
     Private Guard As Form, CardClosed As ManualResetEventSlim
 
@@ -33,7 +32,7 @@ Public Class ClientJobsTests
         Next
         File.Delete(AppDir & "settings.dat")
         Before = Directory.GetFiles(AppDir)
-        Saved = Ui.Run(Function() Fields.Select(Function(x) If(TypeOf x.GetValue(Nothing) Is IList AndAlso Not x.FieldType.IsArray, New ArrayList(CType(x.GetValue(Nothing), IList)), x.GetValue(Nothing))).ToArray())
+        Saved = Ui.Run(Function() SaveModule())
         Ui.Run(Sub() ClientFileTests.NewClientFile())
     End Sub
 
@@ -44,14 +43,7 @@ Public Class ClientJobsTests
                        x.Close()
                    Next
                    MonoPath.SetValue(Nothing, MonoWas)
-                   For i = 0 To Fields.Length - 1
-                       If TypeOf Saved(i) Is ArrayList Then
-                           Dim l = CType(Fields(i).GetValue(Nothing), IList) : l.Clear()
-                           For Each x In CType(Saved(i), ArrayList) : l.Add(x) : Next
-                       Else
-                           Fields(i).SetValue(Nothing, Saved(i))
-                       End If
-                   Next
+                   PutBackModule(Saved)
                End Sub)
         For Each n In Directory.GetFiles(AppDir).Except(Before) : File.Delete(n) : Next
         For Each k In Kept

@@ -12,7 +12,6 @@ Imports MyTaxFriend5.MyTaxFriendModule
 Public Class CommandCenterTests
     Implements IDisposable
     Const Hidden = BindingFlags.NonPublic Or BindingFlags.Instance
-    Private ReadOnly Fields As FieldInfo() = GetType(MyTaxFriendModule).GetFields(BindingFlags.Public Or BindingFlags.Static)
     Private ReadOnly Files As String() = {"settings.dat", "mtf4.dat"}
     Private Saved As Object(), SavedFiles As Byte()(), Pad As Form
     Private A, B As DataUsers
@@ -26,7 +25,7 @@ Public Class CommandCenterTests
     Public Sub New()
         SavedFiles = Files.Select(Function(n) If(File.Exists(StartTests.AppDir & n), File.ReadAllBytes(StartTests.AppDir & n), Nothing)).ToArray()
         Ui.Run(Sub()
-                   Saved = Fields.Select(Function(x) If(TypeOf x.GetValue(Nothing) Is IList AndAlso Not x.FieldType.IsArray, New ArrayList(CType(x.GetValue(Nothing), IList)), x.GetValue(Nothing))).ToArray()
+                   Saved = SaveModule()
                    If PassMePlease = "" Then PassMePlease = "1234"
                    CommandsSettings_AppBarActivation = False
                    If ServicesData.Count = 0 Then F.MainWindow.CreateServicesMenu()
@@ -55,14 +54,7 @@ Public Class CommandCenterTests
                        x.Close()
                    Next
                    SetActiveWindow(IntPtr.Zero)
-                   For i = 0 To Fields.Length - 1
-                       If TypeOf Saved(i) Is ArrayList Then
-                           Dim l = CType(Fields(i).GetValue(Nothing), IList) : l.Clear()
-                           For Each x In CType(Saved(i), ArrayList) : l.Add(x) : Next
-                       ElseIf Not Fields(i).IsInitOnly Then
-                           Fields(i).SetValue(Nothing, Saved(i))
-                       End If
-                   Next
+                   PutBackModule(Saved)
                    F.MainWindow.CreateFavoritessMenu()
                    If LastUsedServices.Count > 0 Then F.MainWindow.AddLastService(LastUsedServices(0)) Else F.MainWindow.UsersActions_LastUsedToolStripMenuItem.DropDownItems.Clear()
                End Sub)

@@ -14,7 +14,6 @@ Public Class DocumentsTests
     Inherits ProgramTest
     Implements IDisposable
 
-    Private Shared ReadOnly Fields As FieldInfo() = GetType(MyTaxFriendModule).GetFields(BindingFlags.Public Or BindingFlags.Static)
     Private ReadOnly Docs As String = StartTests.AppDir & "docs"
     Private ReadOnly Before As String()
     Private Saved As Object()
@@ -25,7 +24,7 @@ Public Class DocumentsTests
         Directory.CreateDirectory(Docs) ' as MainWindow_Load does
         Before = Directory.GetFiles(Docs)
         Ui.Run(Sub()
-                   Saved = Fields.Select(Function(x) If(TypeOf x.GetValue(Nothing) Is IList AndAlso Not x.FieldType.IsArray, New ArrayList(CType(x.GetValue(Nothing), IList)), x.GetValue(Nothing))).ToArray()
+                   Saved = SaveModule()
                    If PassMePlease = "" Then PassMePlease = "1234"
                    A = Client("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ", "ΓΕΩΡΓΙΟΣ")
                    B = Client("987654324", "ΔΗΜΗΤΡΙΟΥ", "ΜΑΡΙΑ")
@@ -57,21 +56,11 @@ Public Class DocumentsTests
     Public Shadows Sub Dispose() Implements IDisposable.Dispose
         MyBase.Dispose() ' cancels the open dialogs, DocumentsPDF among them
         For Each f In Directory.GetFiles(Docs).Except(Before) : File.Delete(f) : Next
-        Dim restore = Sub()
-                          For i = 0 To Fields.Length - 1
-                              If TypeOf Saved(i) Is ArrayList Then
-                                  Dim l = CType(Fields(i).GetValue(Nothing), IList) : l.Clear()
-                                  For Each x In CType(Saved(i), ArrayList) : l.Add(x) : Next
-                              ElseIf Not Fields(i).IsInitOnly Then
-                                  Fields(i).SetValue(Nothing, Saved(i))
-                              End If
-                          Next
-                      End Sub
         Ui.Run(Sub()
-                   restore()
+                   PutBackModule(Saved)
                    MyTaxFriend5.My.MyProject.Forms.MainWindow.FillUsersList("", True)
                    MyTaxFriend5.My.MyProject.Forms.MainWindow.FormArrangebySelectedUser() ' no row selected: menus off again
-                   restore()
+                   PutBackModule(Saved)
                End Sub)
     End Sub
 

@@ -15,7 +15,6 @@ Public Class ErganiDypaGemiTests
     Implements IDisposable
 
     Private Shared ReadOnly Cards As String = RealDirectoryPath().TrimEnd("\"c) & "/DigitalCards/"
-    Private ReadOnly Fields As FieldInfo() = GetType(MyTaxFriendModule).GetFields(BindingFlags.Public Or BindingFlags.Static).Where(Function(x) Not x.IsInitOnly).ToArray()
     Private ReadOnly Saved As Object(), CardsBefore As String()
     Private ReadOnly Caller As Form, CallerEnabled As Boolean
 
@@ -28,7 +27,7 @@ Public Class ErganiDypaGemiTests
     Public Sub New()
         Directory.CreateDirectory(Cards)
         CardsBefore = Directory.GetFiles(Cards)
-        Saved = Ui.Run(Function() Fields.Select(Function(x) If(TypeOf x.GetValue(Nothing) Is IList AndAlso Not x.FieldType.IsArray, New ArrayList(CType(x.GetValue(Nothing), IList)), x.GetValue(Nothing))).ToArray())
+        Saved = Ui.Run(Function() SaveModule())
         ' The digital card window shows the wait screen, which disables the form that last called it (and leaves it so).
         Caller = Ui.Run(Function() F.Wait.CallerForm)
         CallerEnabled = Caller IsNot Nothing AndAlso Ui.Run(Function() Caller.Enabled)
@@ -43,14 +42,7 @@ Public Class ErganiDypaGemiTests
                    For Each k In Application.OpenForms.OfType(Of KartaErgasias)().ToList() : k.Close() : Next
                    F.Wait.CallerForm = Caller
                    If Caller IsNot Nothing AndAlso Not Caller.IsDisposed Then Caller.Enabled = CallerEnabled : Caller.Cursor = Cursors.Default
-                   For i = 0 To Fields.Length - 1
-                       If TypeOf Saved(i) Is ArrayList Then
-                           Dim l = CType(Fields(i).GetValue(Nothing), IList) : l.Clear()
-                           For Each x In CType(Saved(i), ArrayList) : l.Add(x) : Next
-                       Else
-                           Fields(i).SetValue(Nothing, Saved(i))
-                       End If
-                   Next
+                   PutBackModule(Saved)
                End Sub)
         For Each n In Directory.GetFiles(Cards).Except(CardsBefore) : File.Delete(n) : Next
     End Sub

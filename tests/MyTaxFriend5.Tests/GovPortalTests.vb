@@ -15,13 +15,12 @@ Public Class GovPortalTests
     Inherits ProgramTest
     Implements IDisposable
 
-    Private ReadOnly Fields As FieldInfo() = GetType(MyTaxFriendModule).GetFields(BindingFlags.Public Or BindingFlags.Static).Where(Function(x) Not x.IsInitOnly).ToArray()
     Private ReadOnly Saved As Object(), ChromesBefore As Integer()
     Private Card As UserEdit
 
     Public Sub New()
         ChromesBefore = Chromes()
-        Saved = Ui.Run(Function() Fields.Select(Function(x) If(TypeOf x.GetValue(Nothing) Is IList AndAlso Not x.FieldType.IsArray, New ArrayList(CType(x.GetValue(Nothing), IList)), x.GetValue(Nothing))).ToArray())
+        Saved = Ui.Run(Function() SaveModule())
         UsersInfo.Clear() : CarsInfo.Clear() : ChildrenInfo.Clear()
         CommandsSettings_SeleniumWaitTime = 1500
     End Sub
@@ -33,14 +32,7 @@ Public Class GovPortalTests
             Try : Diagnostics.Process.GetProcessById(id).Kill() : Catch : End Try
         Next
         Ui.Run(Sub()
-                   For i = 0 To Fields.Length - 1
-                       If TypeOf Saved(i) Is ArrayList Then
-                           Dim l = CType(Fields(i).GetValue(Nothing), IList) : l.Clear()
-                           For Each x In CType(Saved(i), ArrayList) : l.Add(x) : Next
-                       Else
-                           Fields(i).SetValue(Nothing, Saved(i))
-                       End If
-                   Next
+                   PutBackModule(Saved)
                End Sub)
     End Sub
 

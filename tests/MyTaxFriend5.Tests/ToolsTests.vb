@@ -11,7 +11,6 @@ Public Class ToolsTests
     Inherits ProgramTest
     Implements IDisposable
     Private Shared ReadOnly AppDir As String = RealDirectoryPath()
-    Private Shared ReadOnly Fields As FieldInfo() = GetType(MyTaxFriendModule).GetFields(BindingFlags.Public Or BindingFlags.Static).Where(Function(x) Not x.IsInitOnly AndAlso Not x.IsLiteral).ToArray()
     Private ReadOnly Files As String() = {"mtf4.dat", "settings.dat", "services_new.dat"}
     Private ReadOnly Saved As Object(), SavedFiles As Byte()(), Culture As Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
     Private ReadOnly A, B As DataUsers
@@ -24,7 +23,7 @@ Public Class ToolsTests
 
     Public Sub New()
         SavedFiles = Files.Select(Function(n) If(File.Exists(AppDir & n), File.ReadAllBytes(AppDir & n), Nothing)).ToArray()
-        Saved = Fields.Select(Function(x) If(TypeOf x.GetValue(Nothing) Is IList AndAlso Not x.FieldType.IsArray, New ArrayList(CType(x.GetValue(Nothing), IList)), x.GetValue(Nothing))).ToArray()
+        Saved = SaveModule()
         ClientFileTests.NewClientFile()
         A = ClientFileTests.NewClient("123456783", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
         B = ClientFileTests.NewClient("099887768", "ΝΙΚΟΛΑΟΥ")
@@ -45,14 +44,7 @@ Public Class ToolsTests
                End Sub)
         GC.Collect() : GC.WaitForPendingFinalizers() ' finalize what this test dropped while the UI thread is idle
         Thread.CurrentThread.CurrentCulture = Culture
-        For i = 0 To Fields.Length - 1
-            If TypeOf Saved(i) Is ArrayList Then
-                Dim l = CType(Fields(i).GetValue(Nothing), IList) : l.Clear()
-                For Each x In CType(Saved(i), ArrayList) : l.Add(x) : Next
-            Else
-                Fields(i).SetValue(Nothing, Saved(i))
-            End If
-        Next
+        PutBackModule(Saved)
         For i = 0 To Files.Length - 1
             If SavedFiles(i) Is Nothing Then File.Delete(AppDir & Files(i)) Else File.WriteAllBytes(AppDir & Files(i), SavedFiles(i))
         Next

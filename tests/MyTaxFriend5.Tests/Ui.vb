@@ -70,6 +70,25 @@ Public Module Ui
         Return True
     End Function
 
+    Private ReadOnly ModuleFields As Reflection.FieldInfo() = GetType(MyTaxFriendModule).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+
+    ''' <summary>The program module's fields as they are now (its lists copied), for PutBackModule after a test.</summary>
+    Public Function SaveModule() As Object()
+        Return ModuleFields.Select(Function(x) If(TypeOf x.GetValue(Nothing) Is IList AndAlso Not x.FieldType.IsArray, New ArrayList(CType(x.GetValue(Nothing), IList)), x.GetValue(Nothing))).ToArray()
+    End Function
+
+    ''' <summary>Puts the module's fields back as SaveModule found them; a list keeps its instance, with the saved items.</summary>
+    Public Sub PutBackModule(saved As Object())
+        For i = 0 To ModuleFields.Length - 1
+            If TypeOf saved(i) Is ArrayList Then
+                Dim l = CType(ModuleFields(i).GetValue(Nothing), IList) : l.Clear()
+                For Each x In CType(saved(i), ArrayList) : l.Add(x) : Next
+            ElseIf Not ModuleFields(i).IsInitOnly Then
+                ModuleFields(i).SetValue(Nothing, saved(i))
+            End If
+        Next
+    End Sub
+
     ''' <summary>Where the system's opener of the test run (tests/opener/xdg-open, first on its PATH) records its targets.</summary>
     Public ReadOnly OpenerLog As String = If(Environment.GetEnvironmentVariable("MTF_OPENED"), "/tmp/mtf-opened.txt")
 
