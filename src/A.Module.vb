@@ -30,6 +30,7 @@ Partial Module MyTaxFriendModule
             ' Setting XmlResolver to Nothing stops the reader from fetching external DTDs or
             ' entities named in the file.
             Dim xmlinfo As Xml.XmlReader = New Xml.XmlTextReader(RealDirectoryPath() & "mtf4.dat") With {.XmlResolver = Nothing}
+            Try
             ' The file is read in a single forward pass. Settings must come before the first
             ' UserInfo, because the access check reads IntroCodeCrypt and DatabaseVersion, and
             ' both are filled only from Settings.
@@ -70,8 +71,7 @@ Partial Module MyTaxFriendModule
                         End If
                         ' When this matches, loading stops before the current client is added.
                         ' Anything read before this point stays in the lists, and nothing after it
-                        ' is read. The reader must be closed here because Exit Sub skips the Close
-                        ' at the end.
+                        ' is read. The reader is also closed here, before Exit Sub.
                         If PassMePlease = PassMePleaseLog And DatabaseVersion > 1 Then
                             xmlinfo.Close()
                             Exit Sub
@@ -402,9 +402,11 @@ Partial Module MyTaxFriendModule
                     End If
                 End If
             Loop
-            ' This is reached only after a full pass. The early exit at the access check closes
-            ' the reader on its own.
-            xmlinfo.Close()
+            ' This runs on every exit, including an exception. The early exit at the access check
+            ' closes the reader on its own as well.
+            Finally
+                xmlinfo.Close()
+            End Try
         End If
     End Sub
 End Module
