@@ -439,10 +439,11 @@ Public Class AdminCommandsFiles
 
         ' Always asks for a name, even when the file already has one. The remaining steps match
         ' the Save button.
+        Dim previousname As String = CommandsEdit_FilenameToolStripLabel.Text
         CommandsEdit_FilenameToolStripLabel.Text = InputBox("Γράψτε ένα όνομα υπηρεσίας, σύμφωνα με την ονοματολογία " &
                                                             "των υπηρεσιών στο αντίστοιχο αρχείο.", "Νέο αρχείο")
         If CommandsEdit_FilenameToolStripLabel.Text = "" Then
-            CommandsEdit_FilenameToolStripLabel.Text = "new"
+            CommandsEdit_FilenameToolStripLabel.Text = previousname
             Exit Sub
         End If
 
