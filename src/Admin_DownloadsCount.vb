@@ -61,12 +61,17 @@ Public Class Admin_DownloadsCount
                 Dim ln As String = ""
                 Dim lnTotal As Integer = 0
                 FileOpen(1, RealDirectoryPath() & "downloadscount.txt", OpenMode.Input)
-                Do While Not EOF(1)
-                    ' Each line overwrites the total, so only the last line of the file counts,
-                    ' and it must read as an integer.
-                    DownloadsTotal = LineInput(1)
-                Loop
-                FileClose(1)                             ' Close the file.
+                Try
+                    Do While Not EOF(1)
+                        ' Each line overwrites the total, so only the last line of the file counts,
+                        ' and it must read as an integer.
+                        DownloadsTotal = LineInput(1)
+                    Loop
+                Catch ex As Exception
+                    MsgBox(ex.Message, vbOKOnly Or vbCritical, "Read failed")
+                Finally
+                    FileClose(1)                             ' Close the file.
+                End Try
 
             End If
 
