@@ -117,6 +117,7 @@ Public Class Admin_ServicesEdit
                 ' XmlResolver is set to Nothing so the reader resolves no external resources named
                 ' in the file.
                 myXmlReader = New Xml.XmlTextReader(RealDirectoryPath() & "services_new.dat") With {.XmlResolver = Nothing}
+                Try
                 ' Επανάληψη μέχρι να τελειώσουν όλοι οι κόμβοι.
                 Do While myXmlReader.Read()
                     ' Select case το είδος του κόμβου.
@@ -160,8 +161,10 @@ Public Class Admin_ServicesEdit
                             End Select
                     End Select
                 Loop
+                Finally
                 myXmlReader.Close()
                 .EndUpdate()
+                End Try
             End With
         End If
         ' 2. Φόρτωσε το πεδίο με το σύνολο των υπηρεσιών
@@ -208,9 +211,10 @@ Public Class Admin_ServicesEdit
                 ServiceDetails_OKToolStripButton.Image = My.Resources.add16
                 ServiceDetails_OKToolStripButton.ToolTipText = "Προσθήκη υπηρεσίας"
             Else
-                ' Tag keeps the item's index from when the details were opened.
-                ' WriteServiceDetails later writes to whatever item holds that index.
+                ' Tag keeps the item's index from when the details were opened, and the grid's Tag
+                ' keeps the item itself. WriteServiceDetails later writes to that item.
                 ServiceDetails_OKToolStripButton.Tag = ServicesListView.SelectedItems(0).Index
+                ServicesDetailsDataGridView.Tag = ServicesListView.SelectedItems(0)
                 ServiceDetails_OKToolStripButton.Image = My.Resources.ok16
                 ServiceDetails_OKToolStripButton.ToolTipText = "Αποθήκευση υπηρεσίας"
             End If
@@ -221,7 +225,9 @@ Public Class Admin_ServicesEdit
         If ServiceDetails_OKToolStripButton.Tag = -1 Then
             ' Αν ζητήθηκε προσθήκη
             ' Πάρε τη σειρά που θα προστεθεί
-            Dim addAtRow As Integer = InputBox("Σε ποια σειρά θέλετε να προστεθεί (0 για προσθήκη στο τέλος);", "Σειρά προσθήκηης", "0")
+            Dim addAtRowText As String = InputBox("Σε ποια σειρά θέλετε να προστεθεί (0 για προσθήκη στο τέλος);", "Σειρά προσθήκηης", "0")
+            Dim addAtRow As Integer
+            If Not Integer.TryParse(addAtRowText, addAtRow) Then Exit Sub
             ' Αν η σειρά 0 ή εκτός ορίων γραμμών, τότε πρόσθεσε στο τέλος
             If addAtRow <= 0 OrElse addAtRow > ServicesListView.Items.Count Then
                 With ServicesListView.Items.Add(ServicesDetailsDataGridView.Rows(0).Cells(1).Value)
@@ -250,16 +256,18 @@ Public Class Admin_ServicesEdit
             End If
         Else
             ' Διαφορετικά πρόκειται για αποθήκευση της επεξεργαζόμενης υπηρεσίας
-            With ServicesListView
-                .Items(ServiceDetails_OKToolStripButton.Tag).Text = ServicesDetailsDataGridView.Rows(0).Cells(1).Value
-                .Items(ServiceDetails_OKToolStripButton.Tag).SubItems(1).Text = ServicesDetailsDataGridView.Rows(1).Cells(1).Value
-                .Items(ServiceDetails_OKToolStripButton.Tag).SubItems(2).Text = ServicesDetailsDataGridView.Rows(2).Cells(1).Value
-                .Items(ServiceDetails_OKToolStripButton.Tag).SubItems(3).Text = ServicesDetailsDataGridView.Rows(3).Cells(1).Value
-                .Items(ServiceDetails_OKToolStripButton.Tag).SubItems(4).Text = ServicesDetailsDataGridView.Rows(4).Cells(1).Value
-                .Items(ServiceDetails_OKToolStripButton.Tag).SubItems(5).Text = ServicesDetailsDataGridView.Rows(5).Cells(1).Value
-                .Items(ServiceDetails_OKToolStripButton.Tag).SubItems(6).Text = ServicesDetailsDataGridView.Rows(6).Cells(1).Value
-                .Items(ServiceDetails_OKToolStripButton.Tag).SubItems(7).Text = ServicesDetailsDataGridView.Rows(7).Cells(1).Value
-                .Items(ServiceDetails_OKToolStripButton.Tag).EnsureVisible()
+            Dim editedItem As ListViewItem = TryCast(ServicesDetailsDataGridView.Tag, ListViewItem)
+            If editedItem Is Nothing OrElse editedItem.ListView Is Nothing Then Exit Sub
+            With editedItem
+                .Text = ServicesDetailsDataGridView.Rows(0).Cells(1).Value
+                .SubItems(1).Text = ServicesDetailsDataGridView.Rows(1).Cells(1).Value
+                .SubItems(2).Text = ServicesDetailsDataGridView.Rows(2).Cells(1).Value
+                .SubItems(3).Text = ServicesDetailsDataGridView.Rows(3).Cells(1).Value
+                .SubItems(4).Text = ServicesDetailsDataGridView.Rows(4).Cells(1).Value
+                .SubItems(5).Text = ServicesDetailsDataGridView.Rows(5).Cells(1).Value
+                .SubItems(6).Text = ServicesDetailsDataGridView.Rows(6).Cells(1).Value
+                .SubItems(7).Text = ServicesDetailsDataGridView.Rows(7).Cells(1).Value
+                .EnsureVisible()
             End With
         End If
         ' Ενημέρωσε τον αριθμό εγγραφών
@@ -395,6 +403,7 @@ Public Class Admin_ServicesEdit
 
     Private Sub ServiceDetails_OKToolStripButton_Click(sender As Object, e As EventArgs) Handles ServiceDetails_OKToolStripButton.Click
         ' Εφαρμόζει αλλαγές στη νέα ή επεξεργαζόμενη υπηρεσία.
+        If ServicesDetailsDataGridView.Rows.Count < 8 Then Exit Sub
         WriteServiceDetails()
         ' The grid is cleared after writing, so the next add or edit starts again from
         ' FillServiceDetails.
@@ -474,7 +483,8 @@ Public Class Admin_ServicesEdit
             'αν ο χρήστης πατήσει ακύρωση, βγε
             If tmpContable = "" Then Exit Sub
             'αν δεν βάλει το 0,1 ή 2 σαν αποτέλεσμα, βγε
-            If CByte(tmpContable) > 2 Then Exit Sub
+            Dim changeType As Byte
+            If Not Byte.TryParse(tmpContable, changeType) OrElse changeType > 2 Then Exit Sub
             'Δημιουργήσε την αντίστοιχη γραμμή στο αρχείο καταγραφής:
             '1. Φορέας: το Text του επιλεγμένου στοιχείου
             '2. Τίτλος: Στήλη 4 του επιλεγμένου στοιχείου
