@@ -272,10 +272,10 @@ Public Class Admin_TestBrowser
         If theparameter = "" Then Exit Sub
         Dim theorder = InputBox("The Order Number (99 for last)", "Εισαγωγή στοιχείων", "0")
         If theorder = "" Then Exit Sub
-        Dim theorderNumeric = CInt(theorder)
 
         With TestingGeckoWebBrowser
             Try
+                Dim theorderNumeric = CInt(theorder)
                 ' 99 is a marker for the last match, not index 99, so the hundredth element cannot
                 ' be picked by number.
                 If theorderNumeric = 99 Then
@@ -449,6 +449,7 @@ Public Class Admin_TestBrowser
     ''' codes.
     ''' </summary>
     Private Sub Order_KEAOLoginFromOtherServicesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Order_KEAOLoginFromOtherServicesToolStripMenuItem.Click
+        Try
         With TestingGeckoWebBrowser
             '--SIMPLE TO LOG IN USING KEAO LOGIN FROM OTHER SERVICES PAGE---'
 
@@ -461,6 +462,9 @@ Public Class Admin_TestBrowser
             theform.submit()
             AddLogInfo(3, "KEAOLoginFromOtherServices ΕΠΙΤΥΧΙΑ")
         End With
+        Catch ex As Exception
+            AddLogInfo(3, "KEAOLoginFromOtherServices ΑΠΟΤΥΧΙΑ: " & ex.Message)
+        End Try
     End Sub
 
     ''' <summary>
