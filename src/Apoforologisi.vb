@@ -124,7 +124,7 @@ Public Class Apoforologisi
         If whatstring.Length > 0 Then
             whatstring.Replace(".", "")
             whatstring.Replace(".", "")
-            Dim whatnumber As Double = whatstring
+            Dim whatnumber As Double = If(IsNumeric(whatstring), CDbl(whatstring), 0)
             Return whatnumber
         Else
             Return 0
