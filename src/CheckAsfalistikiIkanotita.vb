@@ -113,18 +113,23 @@ Public Class CheckAsfalistikiIkanotita
         driverOptionsMe.AddUserProfilePreference("profile.default_content_setting_values.notifications", 2) ' Απενεργοποιεί ειδοποιήσεις
 
         Dim driverMe As IWebDriver = New OpenQA.Selenium.Chrome.ChromeDriver(ChromeDriverServiceMe, driverOptionsMe)
-        driverMe.Navigate.GoToUrl("https://www.idika.org.gr/EfkaServices/Application/MyDashboard.aspx")
-
-        'Tαυτοποίηση taxisnet
-        Dim myButton As IWebElement = driverMe.FindElement(By.Id("ContentPlaceHolder1_btnGGPSAuth_I"))
         Dim js_script = DirectCast(driverMe, IJavaScriptExecutor)
         Dim wait_script = New WebDriverWait(driverMe, TimeSpan.FromSeconds(10))
-        ' A script click fires even when Selenium would report the button as covered or not
-        ' interactable.
-        js_script.ExecuteScript("arguments[0].click();", myButton) ' Εκτέλεση JavaScript για κλικ στο κουμπί
-        ' Waits up to 10 seconds for the page to finish loading; after that WebDriverWait throws a
-        ' timeout exception.
-        wait_script.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Try
+            driverMe.Navigate.GoToUrl("https://www.idika.org.gr/EfkaServices/Application/MyDashboard.aspx")
+
+            'Tαυτοποίηση taxisnet
+            Dim myButton As IWebElement = driverMe.FindElement(By.Id("ContentPlaceHolder1_btnGGPSAuth_I"))
+            ' A script click fires even when Selenium would report the button as covered or not
+            ' interactable.
+            js_script.ExecuteScript("arguments[0].click();", myButton) ' Εκτέλεση JavaScript για κλικ στο κουμπί
+            ' Waits up to 10 seconds for the page to finish loading; after that WebDriverWait throws a
+            ' timeout exception.
+            wait_script.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Catch ex As Exception
+            driverMe.Quit()
+            Throw
+        End Try
 
         Try
             driverMe.FindElement(By.Id("j_username")).Clear()
@@ -147,7 +152,12 @@ Public Class CheckAsfalistikiIkanotita
             driverMe.Quit()
             Exit Sub
         End Try
-        wait_script.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Try
+            wait_script.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Catch ex As Exception
+            driverMe.Quit()
+            Throw
+        End Try
         Try
             'ΕΙΣΑΓΩΓΗ ΑΜΚΑ
             driverMe.FindElement(By.Id("ContentPlaceHolder1_ASPxFormLayout1_ASPxFormLayout1_E1AMKA_I")).SendKeys(ActiveUserInfo.AMKA)
@@ -192,7 +202,7 @@ Public Class CheckAsfalistikiIkanotita
         'έμμεσα μέλη
         Try
             Dim tempEmmesaList As List(Of DataAsfalistikiIkanotitaEmmesa) = ActiveUserInfo.AsfalistikiEnimerotita_EmmesaList
-            tempEmmesaList.Clear()
+            Dim tempNewEmmesaList As New List(Of DataAsfalistikiIkanotitaEmmesa)
             Dim tempEmmesaListRecords As System.Collections.ObjectModel.ReadOnlyCollection(Of IWebElement) = driverMe.FindElements(By.XPath("//tr[starts-with(@id,'ContentPlaceHolder1_panelAsfIkan_GridDependants_DXDataRow')]"))
             For Each tempIWebElementLine As IWebElement In tempEmmesaListRecords
                 ' Each row needs at least four cells and an image in the fourth; otherwise the
@@ -214,8 +224,10 @@ Public Class CheckAsfalistikiIkanotita
                 Else 'KANTALIE RED
                     newRecord.Active = False
                 End If
-                ActiveUserInfo.AsfalistikiEnimerotita_EmmesaList.Add(newRecord)
+                tempNewEmmesaList.Add(newRecord)
             Next
+            tempEmmesaList.Clear()
+            tempEmmesaList.AddRange(tempNewEmmesaList)
             tempEmmesaList = Nothing
         Catch ex As Exception
             MsgBox("Πρόβλημα κατά την άντληση στοιχείων (έμμεσα μέλη). Η διαδικασία θα διακοπεί.", vbCritical, "Ξαναπροσπαθήστε")
@@ -232,6 +244,7 @@ Public Class CheckAsfalistikiIkanotita
         ' turned off.
         HasChanges = True
         If CommandsSettings_SaveOnExit = False Then ExportAll(False)
+        ClearAll()
         ReadInfo()
 
     End Sub
@@ -242,12 +255,14 @@ Public Class CheckAsfalistikiIkanotita
         Me.Enabled = False
         Wait.DisplayWait("getinfo", True)
 
-        SeleniumOps_CheckAsfalistikiIkanotita()
-
-        Wait.Close()
-        Me.Enabled = True
-        Me.Cursor = Cursors.Default
-        Me.Focus()
+        Try
+            SeleniumOps_CheckAsfalistikiIkanotita()
+        Finally
+            Wait.Close()
+            Me.Enabled = True
+            Me.Cursor = Cursors.Default
+            Me.Focus()
+        End Try
     End Sub
 
     Private Sub CheckAsfalistikiIkanotita_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
