@@ -52,7 +52,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΕΞΟΥΣΙΟΔΟΤΗΣΗ [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\eksousiodotisi.pdf"), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\eksousiodotisi.pdf"), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -98,6 +98,7 @@ Partial Public Class DocumentsPDF
                     ' Close writes the filled form to the output file and releases it. It has to
                     ' come before the viewer is launched, so the viewer opens the finished file.
                     pdfDoc.Close()
+                    End Using
 
 
                     ' Opening has its own Try, so a viewer problem is reported separately from a
@@ -145,7 +146,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΥΠΕΥΘΥΝΗ ΔΗΛΩΣΗ [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\yd.pdf"), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\yd.pdf"), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -190,6 +191,7 @@ Partial Public Class DocumentsPDF
                     If form.GetField("imerominia") IsNot Nothing Then form.GetField("imerominia").SetValue(Date.Now.ToShortDateString, font1, 12.0F)
 
                     pdfDoc.Close()
+                    End Using
 
                     If MsgBox("Έντυπο δημιουργήθηκε. Θέλετε να το ανοίξετε;", vbQuestion + vbYesNo, "Επιτυχία") = vbYes Then
                         Try
@@ -220,7 +222,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΑΑΔΕ ΚΛΕΙΔΑΡΙΘΜΟΣ [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\kleidarithmos.pdf"), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\kleidarithmos.pdf"), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -295,7 +297,11 @@ Partial Public Class DocumentsPDF
                             If form.GetField("ekmerous_onomapatera") IsNot Nothing Then form.GetField("ekmerous_onomapatera").SetValue(.EponimoPatera & " " & .OnomaPatera, font1, 12.0F)
                             If form.GetField("ekmerous_onomamiteras") IsNot Nothing Then form.GetField("ekmerous_onomamiteras").SetValue(.EponimoMiteras & " " & .OnomaMiteras, font1, 12.0F)
                             If form.GetField("ekmerous_id") IsNot Nothing Then form.GetField("ekmerous_id").SetValue(.IDNumber, font1, 12.0F)
-                            If form.GetField("ekmerous_idarxi") IsNot Nothing Then form.GetField("ekmerous_idarxi").SetValue(.IDIssueDate & "-" & .IDIssueService, font1, 12.0F)
+                            If .IDIssueDate.Date <> DateSerial(1900, 1, 1) Then
+                                If form.GetField("ekmerous_idarxi") IsNot Nothing Then form.GetField("ekmerous_idarxi").SetValue(.IDIssueDate & "-" & .IDIssueService, font1, 8.0F)
+                            Else
+                                If form.GetField("ekmerous_idarxi") IsNot Nothing Then form.GetField("ekmerous_idarxi").SetValue(.IDIssueService, font1, 8.0F)
+                            End If
                             If form.GetField("ekmerous_afm") IsNot Nothing Then form.GetField("ekmerous_afm").SetValue(.AFM, font1, 12.0F)
                             If form.GetField("ekmerous_doy") IsNot Nothing Then form.GetField("ekmerous_doy").SetValue(.DOY, font1, 12.0F)
                             If form.GetField("ekmerous_email") IsNot Nothing Then form.GetField("ekmerous_email").SetValue(.Email, font1, 12.0F)
@@ -316,6 +322,7 @@ Partial Public Class DocumentsPDF
                     If form.GetField("dateplace") IsNot Nothing Then form.GetField("dateplace").SetValue(Date.Now.ToShortDateString, font1, 12.0F)
 
                     pdfDoc.Close()
+                    End Using
 
                     If MsgBox("Έντυπο δημιουργήθηκε. Θέλετε να το ανοίξετε;", vbQuestion + vbYesNo, "Επιτυχία") = vbYes Then
                         Try
@@ -346,7 +353,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΑΑΔΕ-ΑΦΜ [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\afm.pdf"), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\afm.pdf"), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -432,6 +439,7 @@ Partial Public Class DocumentsPDF
                     If form.GetField("placedate") IsNot Nothing Then form.GetField("placedate").SetValue(Date.Now.ToShortDateString, font1, 12.0F)
 
                     pdfDoc.Close()
+                    End Using
 
                     If MsgBox("Έντυπο δημιουργήθηκε. Θέλετε να το ανοίξετε;", vbQuestion + vbYesNo, "Επιτυχία") = vbYes Then
                         Try
@@ -490,7 +498,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΕΝΤΥΠΟ Δ210 [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\d210.pdf"), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\d210.pdf"), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -636,6 +644,7 @@ Partial Public Class DocumentsPDF
                         End With
                     End With
                     pdfDoc.Close()
+                    End Using
 
                     If MsgBox("Έντυπο δημιουργήθηκε. Θέλετε να το ανοίξετε;", vbQuestion + vbYesNo, "Επιτυχία") = vbYes Then
                         Try
@@ -673,7 +682,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΑΙΤΗΣΗ THESI [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\" & thesi_template), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\" & thesi_template), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -706,6 +715,7 @@ Partial Public Class DocumentsPDF
                     End With
 
                     pdfDoc.Close()
+                    End Using
 
                     If MsgBox("Έντυπο δημιουργήθηκε. Θέλετε να το ανοίξετε;", vbQuestion + vbYesNo, "Επιτυχία") = vbYes Then
                         Try
@@ -730,7 +740,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΕΝΤΥΠΟ Α110 [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\a110.pdf"), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\a110.pdf"), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -792,6 +802,7 @@ Partial Public Class DocumentsPDF
                     End With
 
                     pdfDoc.Close()
+                    End Using
 
                     If MsgBox("Έντυπο δημιουργήθηκε. Θέλετε να το ανοίξετε;", vbQuestion + vbYesNo, "Επιτυχία") = vbYes Then
                         Try
@@ -815,7 +826,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΕΝΤΥΠΟ Α010 [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\a010.pdf"), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\a010.pdf"), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -846,6 +857,7 @@ Partial Public Class DocumentsPDF
                     End With
 
                     pdfDoc.Close()
+                    End Using
 
                     If MsgBox("Έντυπο δημιουργήθηκε. Θέλετε να το ανοίξετε;", vbQuestion + vbYesNo, "Επιτυχία") = vbYes Then
                         Try
@@ -891,7 +903,7 @@ Partial Public Class DocumentsPDF
                     Dim literalpdfaddress As String = RealDirectoryPath() & "docs\" & GetDateForFilename(DateTime.Now) & "-ΕΝΤΥΠΟ Δ211 [" & ActiveUserInfo.Eponimo & " " & ActiveUserInfo.Onoma & "].pdf"
 
                     'Create PdfDocument.
-                    Dim pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\d211.pdf"), New PdfWriter(literalpdfaddress))
+                    Using pdfDoc As New PdfDocument(New PdfReader(RealDirectoryPath() & "templates\d211.pdf"), New PdfWriter(literalpdfaddress))
 
                     'Initialize PDF document
                     Dim pdf As PdfDocument = pdfDoc
@@ -1007,6 +1019,7 @@ Partial Public Class DocumentsPDF
                     End With
 
                     pdfDoc.Close()
+                    End Using
 
                     If MsgBox("Έντυπο δημιουργήθηκε. Θέλετε να το ανοίξετε;", vbQuestion + vbYesNo, "Επιτυχία") = vbYes Then
                         Try

@@ -17,15 +17,22 @@ Namespace iText.Kernel.Pdf
     End Class
 
     Public Class PdfDocument
+        Implements IDisposable
         Friend ReadOnly Doc As PdfSharp.Pdf.PdfDocument
         Private ReadOnly outPath As String
+        Private closed As Boolean
         Public Sub New(reader As PdfReader, writer As PdfWriter)
             Doc = PdfSharp.Pdf.IO.PdfReader.Open(reader.Path, PdfDocumentOpenMode.Modify)
             outPath = writer.Path
         End Sub
         Public Sub Close()
+            If closed Then Return
+            closed = True
             Doc.Save(outPath)
             Doc.Close()
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Close()
         End Sub
     End Class
 End Namespace
