@@ -12,7 +12,13 @@ Public Class EntypoText
         If EksousiodotisiDetailsGroupBox.Enabled Then
             If PersonNameTextBox.Text = "" Or PersonFatherTextBox.Text = "" Or PersonATTextBox.Text = "" Then
                 MsgBox("Τα στοιχεία εξουσιοδοτούμενου με αστεράκι είναι υποχρεωτικά.", MsgBoxStyle.Critical, "Κενό κείμενο")
-                EntypoTextBox.Focus()
+                If PersonNameTextBox.Text = "" Then
+                    PersonNameTextBox.Focus()
+                ElseIf PersonFatherTextBox.Text = "" Then
+                    PersonFatherTextBox.Focus()
+                Else
+                    PersonATTextBox.Focus()
+                End If
                 Exit Sub
             End If
         End If
