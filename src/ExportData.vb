@@ -183,6 +183,9 @@ Public Class ExportData
                 OpenExternalLink(sfDialog.FileName)
 
             Catch ex As Exception
+                'close the file
+                FileClose(1)
+
                 'an error occured
                 MsgBox("Πρόβλημα κατά την εξαγωγή δεδομένων." & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Εξαγωγή σε CSV δεν ολοκληρώθηκε")
             End Try
