@@ -136,6 +136,7 @@ Public Class FirefoxWebBrowser
                     Case 2  'Δηλώσεις Επικοινωνίας
                         ' The message box below holds this step until the user confirms the page
                         ' is ready, because the fields are read right after it.
+                        ActiveStep += 1
                         FirefoxMTFGeckoWebBrowser.Navigate("https://www1.aade.gr/sgsisapps5/comregistry/index.html?#!/mhtrwoepikoinwnias")
                         MsgBox("Περίμενετε να φορτώσει η σελίδα και πατήστε ΟΚ", vbInformation, "Αναμονή")
 
@@ -150,17 +151,18 @@ Public Class FirefoxWebBrowser
                                 ' Only the first text containing "@" is kept as the email. The two
                                 ' phone fields are overwritten on every match, so the last match
                                 ' wins.
-                                If mycollection(i).TextContent.Contains("@") And found_email = False Then
-                                    UserEdit.UserEmailTextBox.Text = mycollection(i).TextContent
+                                Dim thevalue As String = New Gecko.DOM.GeckoInputElement(mycollection(i).DomObject).Value
+                                If thevalue.Contains("@") And found_email = False Then
+                                    UserEdit.UserEmailTextBox.Text = thevalue
                                     found_email = True
                                 End If
                                 ' The match is on the first two characters of the whole text, so
                                 ' leading spaces or a prefix before the number prevent a match.
-                                If mycollection(i).TextContent.StartsWith("69") Then
-                                    UserEdit.UserKinitoTextBox.Text = mycollection(i).TextContent
+                                If thevalue.StartsWith("69") Then
+                                    UserEdit.UserKinitoTextBox.Text = thevalue
                                 End If
-                                If mycollection(i).TextContent.StartsWith("23") Then
-                                    UserEdit.UserKatoikiaStatheroTextBox.Text = mycollection(i).TextContent
+                                If thevalue.StartsWith("23") Then
+                                    UserEdit.UserKatoikiaStatheroTextBox.Text = thevalue
                                 End If
                             Next
                             ' OK is returned whenever any element matched the class list, even if
@@ -548,7 +550,11 @@ Public Class FirefoxWebBrowser
     Private Sub ServiceCommand_Taxisnet_CheckboxValueBySetValue(thename As String, ordernumber As Byte, ischecked As Boolean)
         Try
             Dim UseGSISLinkCheckbox As New Gecko.DOM.GeckoSelectElement(FirefoxMTFGeckoWebBrowser.Document.GetElementsByName(thename).Item(ordernumber).DomObject)
-            UseGSISLinkCheckbox.SetAttribute("checked", ischecked)
+            If ischecked Then
+                UseGSISLinkCheckbox.SetAttribute("checked", "checked")
+            Else
+                UseGSISLinkCheckbox.RemoveAttribute("checked")
+            End If
             AddtoLogFile("Tax_CheckboxValueSet on step " & ActiveStep & ": Success")
         Catch ex As Exception
             AddtoLogFile("Tax_CheckboxValueSet on step " & ActiveStep & ": Failed (" & thename & "-" & ordernumber & "-" & ischecked.ToString & " / " & ex.Message & ")")

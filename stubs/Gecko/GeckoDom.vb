@@ -72,6 +72,10 @@ Namespace Gecko
         Public Sub SetAttribute(name As String, value As String)
             Node.SetAttributeValue(name, WebUtility.HtmlEncode(value))
         End Sub
+
+        Public Sub RemoveAttribute(name As String)
+            Node.Attributes.Remove(name)
+        End Sub
     End Class
 
     Public Class GeckoHtmlElement

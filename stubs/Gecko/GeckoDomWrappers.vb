@@ -33,6 +33,20 @@ Namespace Gecko.DOM
         End Sub
     End Class
 
+    Public Class GeckoInputElement
+        Inherits GeckoHtmlElement
+
+        Public Sub New(element As Object)
+            MyBase.New(DirectCast(element, HtmlNode))
+        End Sub
+
+        Public ReadOnly Property Value As String
+            Get
+                Return If(GetAttribute("value"), "")
+            End Get
+        End Property
+    End Class
+
     Public Class GeckoSelectElement
         Inherits GeckoHtmlElement
 
