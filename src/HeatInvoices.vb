@@ -455,10 +455,20 @@ Public Class HeatInvoices
         Dim js As IJavaScriptExecutor = CType(TheChromeDriver, IJavaScriptExecutor)
         ' Until returns as soon as its condition holds and throws once the 10 seconds run out.
         Dim wait As New WebDriverWait(TheChromeDriver, TimeSpan.FromSeconds(10)) 'this will wait at least 10sec until the page is ready 
-        'Go to AADE url login page
-        TheChromeDriver.Navigate.GoToUrl("https://www1.aade.gr/aadeapps3/myThermansi")
-        'Wait for full load
-        wait.Until(Function(d As IWebDriver) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Try
+            'Go to AADE url login page
+            TheChromeDriver.Navigate.GoToUrl("https://www1.aade.gr/aadeapps3/myThermansi")
+            'Wait for full load
+            wait.Until(Function(d As IWebDriver) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Catch ex As Exception
+            TheChromeDriver.Quit()
+            Me.Enabled = True
+            Me.Cursor = Windows.Forms.Cursors.Default
+            Activate()
+            Focus()
+            MsgBox("Αδυναμία προσπέλασης στα στοιχεία της σελίδας. Παρακαλώ ξαναπροσπαθήστε.", MsgBoxStyle.Critical, "Ξαναπροσπαθήστε")
+            Exit Sub
+        End Try
         'wait some more time
         Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime)
         'Click on tax buttons
@@ -501,7 +511,17 @@ Public Class HeatInvoices
         'wait some more time
         Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime)
         ' The login may open a new tab, so control moves to the last window handle.
-        TheChromeDriver.SwitchTo.Window(TheChromeDriver.WindowHandles.Last) 'in case more tabs are open, switch to latest
+        Try
+            TheChromeDriver.SwitchTo.Window(TheChromeDriver.WindowHandles.Last) 'in case more tabs are open, switch to latest
+        Catch ex As Exception
+            TheChromeDriver.Quit()
+            Me.Enabled = True
+            Me.Cursor = Windows.Forms.Cursors.Default
+            Activate()
+            Focus()
+            MsgBox("Αδυναμία προσπέλασης στα στοιχεία της σελίδας. Παρακαλώ ξαναπροσπαθήστε.", MsgBoxStyle.Critical, "Ξαναπροσπαθήστε")
+            Exit Sub
+        End Try
         'Check whether the user is not permitted to declare invoices
         Dim result As ReadOnlyCollection(Of IWebElement) = TheChromeDriver.FindElements(By.XPath("//h4[contains(text(),'Δεν έχετε δικαίωμα υποβολής δήλωσης παραστατικών')]"))
         If result.Count > 0 Then
@@ -672,6 +692,8 @@ Public Class HeatInvoices
                 ' The dialog's save button is clicked through script. Selenium reports no error if
                 ' it does nothing, so a failed save is not detected here.
                 CType(TheChromeDriver, IJavaScriptExecutor).ExecuteScript("arguments[0].click();", fieldToClick)
+                'wait some more time
+                Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime)
                 'loop will start again as far as there are more invoices to add..
             Catch ex As Exception
                 TheChromeDriver.Quit()
