@@ -350,12 +350,15 @@ Public Class HeatInvoices_Edit
                 Select Case IO.Path.GetExtension(HeatInvoices.GetFullFilenameForHeatInvoiceFolder(.Text)).ToLower
                     Case ".jpg", ".jpeg", ".png", ".gif", ".bmp"
                         Using imageFile As New FileStream(HeatInvoices.GetFullFilenameForHeatInvoiceFolder(.Text), FileMode.Open, FileAccess.Read)
-                            HeatInvoiceInfo_InvoiceAttachmentPictureBox.Image = Image.FromStream(imageFile)
-                            ' Image.FromStream keeps reading from its stream for the life of the
-                            ' image, so the clone is what stays in the PictureBox once the Using
-                            ' block closes the file. Without it the preview could fail after the
-                            ' stream closes.
-                            HeatInvoiceInfo_InvoiceAttachmentPictureBox.Image = CType(HeatInvoiceInfo_InvoiceAttachmentPictureBox.Image.Clone, Image)
+                            Using loadedImage As Image = Image.FromStream(imageFile)
+                                Dim previousImage As Image = HeatInvoiceInfo_InvoiceAttachmentPictureBox.Image
+                                ' Image.FromStream keeps reading from its stream for the life of the
+                                ' image, so a new Bitmap copy is what stays in the PictureBox once the
+                                ' Using block closes the file. Without it the preview could fail after the
+                                ' stream closes.
+                                HeatInvoiceInfo_InvoiceAttachmentPictureBox.Image = New Bitmap(loadedImage)
+                                If previousImage IsNot Nothing Then previousImage.Dispose()
+                            End Using
                         End Using
                     Case ".pdf"
                         HeatInvoiceInfo_InvoiceAttachmentPictureBox.Image = My.Resources.filetypes_pdf_64
