@@ -324,7 +324,11 @@ Public Class InsertClientsWizard
             For i As Integer = 0 To .Columns.Count - 1
                 For j As Integer = 0 To .Items.Count - 1
 
-                    ' Assumes every row has at least as many fields as there are columns.
+                    ' A row with fewer fields than there are columns stops the run here.
+                    If .Items.Item(j).SubItems.Count <= i Then
+                        MsgBox("Λανθασμένη μορφή αρχείου στη γραμμή " & j + 1 & ".", MsgBoxStyle.Critical, "Λάθος")
+                        Return False
+                    End If
                     Dim val As String = .Items.Item(j).SubItems(i).Text ' ΔΙΑΒΑΣΕ ΤΑ ΔΕΔΟΜΕΝΑ
 
                     If .Columns(i).Text = "Ημερομηνία γέννησης" Or .Columns(i).Text = "Ημερομηνία έκδοσης ταυτότητας" Or .Columns(i).Text = "Εργασία: Ημερομηνία έναρξης" Then ' ΕΛΕΓΧΟΣ ΕΓΚΥΡΟΤΗΤΑΣ ΗΜΕΡΟΜΗΝΙΩΝ
