@@ -305,7 +305,7 @@ Public Class KartaErgasias
             {"downloadPath", localdirpath}
         }
 
-        Dim driver As New ChromeDriver(theoptions)
+        Dim driver As New ChromeDriver(aservice, theoptions)
         ' Downloads are pointed at the same folder twice, by profile preference and by the
         ' DevTools command. The wait loop and the move below look only there.
         driver.ExecuteCdpCommand("Browser.setDownloadBehavior", parameters)
@@ -839,6 +839,7 @@ Public Class KartaErgasias
             End If
         Catch ex As Exception
             Wait.Close()
+            MsgBox("Πρόβλημα κατά την ανάγνωση των δεδομένων ψηφιακής κάρτας εργασίας." & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Λάθος")
         End Try
 
 
@@ -938,6 +939,7 @@ Public Class KartaErgasias
             End If
         Catch ex As Exception
             Wait.Close()
+            MsgBox("Πρόβλημα κατά την ανάγνωση των δεδομένων ψηφιακής οργάνωσης χρόνου εργασίας." & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Λάθος")
         End Try
 
         GetUpdateDateTime()
@@ -1223,7 +1225,7 @@ Public Class KartaErgasias
                 Dim daysToSubtract As Integer = weekdaynumber - DayOfWeek.Monday
                 weekstart = todaydate.AddDays(-daysToSubtract)
                 Filter_DateFromDateTimePicker.Value = New Date(weekstart.Year, weekstart.Month, weekstart.Day, 0, 1, 0)
-                Filter_DateToDateTimePicker.Value = New Date(weekstart.AddDays(6).Year, weekstart.AddDays(6).Month, weekstart.AddDays(6).Day, 0, 1, 0)
+                Filter_DateToDateTimePicker.Value = New Date(weekstart.AddDays(6).Year, weekstart.AddDays(6).Month, weekstart.AddDays(6).Day, 23, 59, 0)
             Case 3  'Αυτόν τον μήνα
                 Filter_DateFromDateTimePicker.Value = New Date(Date.Now.Year, Date.Now.Month, 1, 0, 1, 0)
                 Filter_DateToDateTimePicker.Value = New Date(Date.Now.Year, Date.Now.Month, Date.DaysInMonth(Date.Now.Year, Date.Now.Month), 23, 59, 0)
@@ -1266,7 +1268,7 @@ Public Class KartaErgasias
         ReadCalendarExcelFile()
         ' An empty list after loading, from a missing file or a month with no rows, leads to the
         ' download offer. Because RefreshLists runs at load, the offer can appear on opening.
-        If CalendarListView.Items.Count = 0 Then
+        If ErganiCalendarInfo.Count = 0 Then
             If MsgBox("Δεν βρέθηκαν δεδομένα ψηφιακής οργάνωσης χρόνου εργασίας για αυτό τον μήνα. Θέλετε να αντλήσετε τα δεδομένα από το Εργάνη;", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Άντληση στοιχείων") = MsgBoxResult.Yes Then
                 StartProcedure_CalendarToolStripButton.PerformClick()
             End If
