@@ -70,6 +70,7 @@ Public Class LoginForm
             Dim YesNo As MsgBoxResult
             YesNo = MsgBox("Θέλετε να μεταφέρετε το αρχείο χρηστών από το My Tax Friend 4 στη νέα έκδοση;", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Ερώτηση")
             If YesNo = MsgBoxResult.Yes Then CopyClientsFromMTF4Procedure()
+            If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "mtf4.dat") Then Exit Sub
 
             'Ask to set a pass code
             Dim Pass1, Pass2 As String
