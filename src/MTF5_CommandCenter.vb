@@ -183,7 +183,7 @@ Public Class MTF5_CommandCenter
         Else
             ' Without an app bar the form sits in the bottom right corner of the primary working
             ' area.
-            Me.Location = New Point(Screen.PrimaryScreen.WorkingArea.Width - Me.Width, Screen.PrimaryScreen.WorkingArea.Height - Me.Height)
+            Me.Location = New Point(Screen.PrimaryScreen.WorkingArea.Right - Me.Width, Screen.PrimaryScreen.WorkingArea.Bottom - Me.Height)
         End If
     End Sub
 
@@ -368,12 +368,16 @@ Public Class MTF5_CommandCenter
             ' Nothing to highlight in an empty grid.
             If .RowCount = 0 Then Exit Sub
             For i As Integer = 0 To .RowCount - 1
+                Dim oldfont As Font = .Rows(i).Cells(2).Style.Font
                 .Rows(i).Cells(2).Style.Font = New Font(.Font, FontStyle.Regular)
+                If oldfont IsNot Nothing Then oldfont.Dispose()
             Next
 
             ' A header click passes -1, which only resets all rows to regular weight.
             If stepindex > -1 Then
+                Dim regularfont As Font = .Rows(stepindex).Cells(2).Style.Font
                 .Rows(stepindex).Cells(2).Style.Font = New Font(.Font, FontStyle.Bold)
+                If regularfont IsNot Nothing Then regularfont.Dispose()
             End If
         End With
     End Sub
@@ -662,6 +666,9 @@ Public Class MTF5_CommandCenter
                 ' find this client.
                 CommandCenterActiveUser.Index = .UsersListView.SelectedItems(0).Text
                 AddToClientList(CommandCenterActiveUser)
+                For k = 2 To ChangeClientToolStripDropDownButton.DropDownItems.Count - 1
+                    CType(ChangeClientToolStripDropDownButton.DropDownItems(k), ToolStripMenuItem).Checked = (CStr(ChangeClientToolStripDropDownButton.DropDownItems(k).Tag) = CStr(CommandCenterActiveUser.Index))
+                Next
 
                 ReloadCommandsToolStripButton.PerformClick()
             End If
@@ -915,7 +922,7 @@ Public Class MTF5_CommandCenter
             My.Computer.Clipboard.SetText(username)
             MsgBox("Όνομα χρήστη αντιγράφηκε.", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "Επιτυχής αντιγραφή")
         Catch ex As Exception
-
+            MsgBox("Αποτυχία αντιγραφής." & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Αποτυχία")
         End Try
     End Sub
 
@@ -966,7 +973,7 @@ Public Class MTF5_CommandCenter
             My.Computer.Clipboard.SetText(thepassword)
             MsgBox("Κωδικός πρόσβασης αντιγράφηκε.", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "Επιτυχής αντιγραφή")
         Catch ex As Exception
-
+            MsgBox("Αποτυχία αντιγραφής." & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Αποτυχία")
         End Try
     End Sub
 
