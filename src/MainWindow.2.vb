@@ -21,7 +21,8 @@ Partial Class MainWindow
                     Loop
                     FileClose(1)
                     Dim newbuildrev As String = Replace(VersionText, " ", ".")
-                    If (Val(My.Application.Info.Version.Major & My.Application.Info.Version.Minor & My.Application.Info.Version.Build)) < Val(VersionText) Then
+                    Dim newVersion As Version = Nothing
+                    If Version.TryParse(newbuildrev, newVersion) AndAlso New Version(My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build) < newVersion Then
                         If MsgBox("Η έκδοση " & newbuildrev & " είναι διαθέσιμη. Θέλετε να την κατεβάσετε και να την εγκαταστήσετε;", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Εντοπίστηκε νέα έκδοση") = MsgBoxResult.Yes Then
                             Me.Cursor = Cursors.WaitCursor
                             If AdminUpdate = False Then
@@ -33,6 +34,7 @@ Partial Class MainWindow
                                     counterRequest.ContentType = "application/x-www-form-urlencoded"
                                     counterRequest.Referer = "http://www.downloads.example/v5/count/counter.php?page=" & VersionText.Replace(" ", "")
                                     Dim counterResponse As HttpWebResponse = counterRequest.GetResponse()
+                                    counterResponse.Close()
                                 Catch counterEx As Exception
                                 End Try
                             End If
@@ -60,6 +62,7 @@ Partial Class MainWindow
                                     counterRequest.ContentType = "application/x-www-form-urlencoded"
                                     counterRequest.Referer = "https://www.downloads.example/v5/count/counter.php?page=s" & ServicesVersion
                                     Dim counterResponse As HttpWebResponse = counterRequest.GetResponse()
+                                    counterResponse.Close()
                                 Catch counterEx As Exception
                                 End Try
                             End If
