@@ -33,7 +33,7 @@ Partial Public Class MainWindow
         If Not ActiveUserInfo.HmerominiaGennisis = DateSerial(1900, 1, 1) Then
             HmerominiaGennisisText = SayDate(HmerominiaGennisis)
         Else
-            HmerominiaGennisis = ""
+            HmerominiaGennisisText = ""
         End If
         Dim ToposGennisis$ = ActiveUserInfo.ToposGennisis
         Dim AT$ = ActiveUserInfo.IDNumber
@@ -133,6 +133,7 @@ Partial Public Class MainWindow
                 'ΥΠΕΥΘΥΝΗ ΔΗΛΩΣΗ
                 Dim HeadImage = New Bitmap(My.Application.Info.DirectoryPath & "\forms\yd.png")
                 e.Graphics.DrawImage(HeadImage, RectHead)
+                HeadImage.Dispose()
 
                 ' Field positions are fixed to the yd.png layout with rows 32 units apart: 315,
                 ' 347 and so on up to 539. The free text then starts 90 units lower, at 629.
@@ -162,18 +163,19 @@ Partial Public Class MainWindow
                 TopDatesY += 90
                 LineWork = 0
                 Dim FmtEntipo = New StringFormat(StringFormatFlags.LineLimit)
-                Dim Entipo = New RectangleF(50, TopDatesY, TextWidth, TextHeight)
+                Dim YDTextHeight% = TextTopMargin + TextHeight - TopDatesY
+                Dim Entipo = New RectangleF(50, TopDatesY, TextWidth, YDTextHeight)
                 ' MeasureString with LineLimit returns in LineWork how many characters fit in
                 ' whole lines, and in LinesFilled how many lines they take. It must use the same
                 ' font, size and StringFormat as the DrawString call below, or the count will not
                 ' match what is drawn.
-                e.Graphics.MeasureString(Mid(YDText, r + 1), EntipoFont, New SizeF(TextWidth, TextHeight), FmtEntipo, LineWork, LinesFilled)
+                e.Graphics.MeasureString(Mid(YDText, r + 1), EntipoFont, New SizeF(TextWidth, YDTextHeight), FmtEntipo, LineWork, LinesFilled)
                 ' If the measured cut lands inside a word, LineWork is walked back to the nearest
-                ' earlier line feed and then moved forward one so that line feed is kept. The
+                ' earlier space or line feed and then moved forward one so that character is kept. The
                 ' outer check guarantees r + LineWork is a valid index before any Substring call.
                 If r + LineWork < YDText.Length Then
                     If Not YDText.Substring((r + LineWork), 1) = " " And Not YDText.Substring((r + LineWork), 1) = vbLf Then
-                        Do Until LineWork <= 0 OrElse YDText.Substring((r + LineWork), 1) = "" OrElse YDText.Substring((r + LineWork), 1) = vbLf
+                        Do Until LineWork <= 0 OrElse YDText.Substring((r + LineWork), 1) = " " OrElse YDText.Substring((r + LineWork), 1) = vbLf
                             LineWork -= 1
                         Loop
                         LineWork += 1
@@ -185,6 +187,7 @@ Partial Public Class MainWindow
                     "με Α.Δ.Τ. " & AT & " και ΑΦΜ " & AFM & " εξουσιοδοτώ τον " & EksousiodotisiPerson &
                     " του " & EksousiodotisiFatherName & ", με Α.Δ.Τ. " & EksousiodotisiAT & " και ΑΦΜ " & EksousiodotisiAFM & " όπως " & EksousiodotisiText & "."
                 'Σχηματισμός γραμμάτων και εκτύπωση
+                fnt.Dispose()
                 fnt = New Font(CapitalFont, FontStyle.Underline)
                 Dim TopDatesY% = 70
                 e.Graphics.DrawString("ΕΞΟΥΣΙΟΔΟΤΗΣΗ", CapitalFont, Brushes.Black, 250, TopDatesY)
@@ -197,7 +200,7 @@ Partial Public Class MainWindow
                 e.Graphics.MeasureString(Mid(EntipoText, r + 1), BoldFont, New SizeF(TextWidth, TextHeight), FmtEntipo, LineWork, LinesFilled)
                 If r + LineWork < EntipoText.Length Then
                     If Not EntipoText.Substring((r + LineWork), 1) = " " And Not EntipoText.Substring((r + LineWork), 1) = vbLf Then
-                        Do Until LineWork <= 0 OrElse EntipoText.Substring((r + LineWork), 1) = "" OrElse EntipoText.Substring((r + LineWork), 1) = vbLf
+                        Do Until LineWork <= 0 OrElse EntipoText.Substring((r + LineWork), 1) = " " OrElse EntipoText.Substring((r + LineWork), 1) = vbLf
                             LineWork -= 1
                         Loop
                         LineWork += 1
@@ -214,6 +217,11 @@ Partial Public Class MainWindow
                 TopDatesY += 20
                 e.Graphics.DrawString("Ο εξουσιοδοτών", BoldFont, Brushes.Black, 485, TopDatesY)
         End Select
+        fnt.Dispose()
+        EntipoFont.Dispose()
+        SmallFont.Dispose()
+        CapitalFont.Dispose()
+        BoldFont.Dispose()
 
     End Sub
     ''' <summary>
