@@ -155,7 +155,7 @@ Partial Public Class MainWindow
             UsersActions_AddToolStripMenuItem.Enabled = True
             UsersActions_EditToolStripMenuItem.Enabled = True
             UsersActions_DeleteToolStripMenuItem.Enabled = True
-            UserActions_ClientFormsToolStripMenuItem.Enabled = True
+            UserActions_ClientFormsToolStripMenuItem.Enabled = UserActions_ClientFormsToolStripMenuItem.DropDownItems.Count > 0
             UserActions_ExportDataToolStripMenuItem.Enabled = True
             UsersActions_MessagesToolStripMenuItem.Enabled = True
             UsersActions_AddUsersMessagesToolStripMenuItem.Enabled = True
@@ -371,7 +371,7 @@ Partial Public Class MainWindow
         Dim servicesFiles As String() = System.IO.Directory.GetFiles(RealDirectoryPath() & "services\")
         Dim heatInvoicesFiles As String() = If(System.IO.Directory.Exists(RealDirectoryPath() & "HeatInvoices\"), System.IO.Directory.GetFiles(RealDirectoryPath() & "HeatInvoices\"), Array.Empty(Of String)())
         Try
-            Using archive = ZipFile.Open(BackupSaveFileDialog.FileName, ZipArchiveMode.Create)
+            Using archive As New ZipArchive(New IO.FileStream(BackupSaveFileDialog.FileName, IO.FileMode.Create), ZipArchiveMode.Create)
                 For Each singleFile In filesToZip
                     archive.CreateEntryFromFile(singleFile, IO.Path.GetFileName(singleFile))
                 Next

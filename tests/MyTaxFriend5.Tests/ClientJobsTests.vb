@@ -255,10 +255,12 @@ Public Class ClientJobsTests
         ' The main window's start makes the docs folder, which the backup packs.
         Directory.CreateDirectory(RealDirectoryPath() & "docs")
         Dim zip = Path.Combine(Path.GetTempPath(), "mtf-backup.zip")
-        File.Delete(zip)
+        File.WriteAllText(zip, "") ' an earlier backup of that name, which the save dialog lets the user replace
         Dim done = Start(Sub() F.MainWindow.SettingsAndSystem_BackupToolStripMenuItem.PerformClick())
         Assert.True(Ui.Answer("θα δημιουργήσετε", DialogResult.Yes))
+        Dim replacing = Threading.Tasks.Task.Run(Function() Ui.Answer("already exists", DialogResult.OK)) ' the dialog asks while its Save click runs
         PickPath(zip)
+        Assert.True(replacing.Result)
         Assert.True(Ui.Answer("ολοκληρώθηκε", DialogResult.OK))
         Finished(done)
         Using z = Compression.ZipFile.OpenRead(zip)
