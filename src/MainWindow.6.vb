@@ -93,12 +93,12 @@ Partial Public Class MainWindow
         Me.Cursor = Cursors.WaitCursor
         DisableCapsLock()
 
-        driver.Navigate().GoToUrl("https://eservices.oaed.gr/pls/apex/f?p=110:LOGIN_DESKTOP:110100767595496")
-        ' The first lookups below use FindElement without a wait, so the page must be fully loaded
-        ' first.
-        driverWait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
-
         Try
+            driver.Navigate().GoToUrl("https://eservices.oaed.gr/pls/apex/f?p=110:LOGIN_DESKTOP:110100767595496")
+            ' The first lookups below use FindElement without a wait, so the page must be fully loaded
+            ' first.
+            driverWait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+
             driver.FindElement(By.XPath("//a[text()='Σύνδεση στο Σύστημα μέσω πιστοποίησης από την ΑΑΔΕ']")).Click()
             Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime)
             driver.FindElement(By.LinkText("Είσοδος στη ΑΑΔΕ")).Click()
@@ -253,9 +253,10 @@ Partial Public Class MainWindow
                 Try
                     ActiveUserInfo.Work_Unemployed_OAEDCardStartDate = CDate(ActiveCardDate)
                     ActiveUserInfo.Work_Unemployed_OAEDCardExpireDate = CDate(ActiveCardDateExp)
+                    MsgBox("Επιτυχής εισαγωγή στοιχείων.", MsgBoxStyle.Information, "Επιτυχία")
                 Catch ex As Exception
+                    MsgBox("Τα στοιχεία εισήχθησαν, αλλά οι ημερομηνίες του δελτίου δεν αναγνωρίστηκαν και δεν ενημερώθηκαν.", MsgBoxStyle.Exclamation, "Προσοχή")
                 End Try
-                MsgBox("Επιτυχής εισαγωγή στοιχείων.", MsgBoxStyle.Information, "Επιτυχία")
                 ' Only this path sets HasChanges. The number stored at the other early exits does
                 ' not set it.
                 HasChanges = True
@@ -330,9 +331,8 @@ Partial Public Class MainWindow
         Dim newVer As String = InputBox("Γράψτε τον αριθμό της έκδοσης υπηρεσιών", "Νέα έκδοση υπηρεσιών", CommandsSettings_PackageVersion.ToString)
         If newVer <> "" Then
             ' IsNumeric also accepts decimals and large values. CByte rounds to even, so "2.5"
-            ' gives 2 and "3.5" gives 4, and it throws an OverflowException for values above 255
-            ' or below 0.
-            If IsNumeric(newVer) Then
+            ' gives 2 and "3.5" gives 4. Values that round to above 255 or below 0 are left out.
+            If IsNumeric(newVer) AndAlso Math.Round(CDbl(newVer)) >= 0 AndAlso Math.Round(CDbl(newVer)) <= 255 Then
                 CommandsSettings_PackageVersion = CByte(newVer)
                 ArrangeUpdatesArea()
                 ExportAll(True)
