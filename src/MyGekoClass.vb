@@ -87,16 +87,16 @@ Friend Class MyGekoClass
     End Sub
 
     Public Sub OnProgressChange2(ByVal aWebProgress As nsIWebProgress, ByVal aRequest As nsIRequest, ByVal aCurSelfProgress As Integer, ByVal aMaxSelfProgress As Integer, ByVal aCurTotalProgress As Integer, ByVal aMaxTotalProgress As Integer) Implements nsIWebProgressListener2.OnProgressChange
-        ' MsgBox is modal, so this callback does not return until the box is closed, and every
-        ' notification opens another box. For example, 300 bytes gives "PROGRESS: 300".
-        MsgBox("PROGRESS: " & aCurSelfProgress)
+        ' Writing to the debug output does not block this callback, and no box is opened per
+        ' notification. For example, 300 bytes gives "PROGRESS: 300".
+        System.Diagnostics.Debug.WriteLine("PROGRESS: " & aCurSelfProgress)
     End Sub
 
     Public Sub OnProgressChange641(ByVal aWebProgress As nsIWebProgress, ByVal aRequest As nsIRequest, ByVal aCurSelfProgress As Long, ByVal aMaxSelfProgress As Long, ByVal aCurTotalProgress As Long, ByVal aMaxTotalProgress As Long) Implements nsIWebProgressListener2.OnProgressChange64
-        ' The numerator is the self progress but the denominator is the total maximum. For
+        ' The numerator is the total progress and the denominator is the total maximum. For
         ' example, 512 and 2048 give "PROGRESS: 512/2048". Long values avoid the Integer limit on
         ' large downloads.
-        MsgBox("PROGRESS: " & aCurSelfProgress & "/" & aMaxTotalProgress)
+        System.Diagnostics.Debug.WriteLine("PROGRESS: " & aCurTotalProgress & "/" & aMaxTotalProgress)
     End Sub
 
     ''' <summary>
