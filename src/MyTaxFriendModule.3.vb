@@ -166,6 +166,7 @@ Partial Module MyTaxFriendModule
         If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "\services\" & file & ".mco") Then
             ' With no resolver, external references in the file are not loaded during parsing.
             Dim reader As XmlReader = New XmlTextReader(RealDirectoryPath() & "\services\" & file & ".mco") With {.XmlResolver = Nothing}
+            Try
             Do While reader.Read()
                 If reader.NodeType = XmlNodeType.Element Then
                     If reader.Name = "Settings" Then
@@ -190,7 +191,9 @@ Partial Module MyTaxFriendModule
                     End If
                 End If
             Loop
-            reader.Close()
+            Finally
+                reader.Close()
+            End Try
         End If
     End Sub
 
