@@ -8,6 +8,7 @@ Partial Module MyTaxFriendModule
 	''' showprogress leaves SaveProgressForm untouched. The written values are the same either way.
 	''' </summary>
 	Public Function ExportAll(Optional showprogress As Boolean = True) As Boolean
+		Dim MTF4File As Xml.XmlTextWriter = Nothing
 		Try
 			' UnicodeEncoding with no arguments gives little-endian UTF-16 with a byte order mark.
 			' Whatever reads the file has to accept that encoding.
@@ -15,7 +16,7 @@ Partial Module MyTaxFriendModule
             ' The file is written next to mtf4.dat under a temporary name. A failure while writing
             ' therefore never leaves a half-written mtf4.dat. An mtf4.tmp left from an earlier run
             ' is overwritten here.
-            Dim MTF4File As New Xml.XmlTextWriter(RealDirectoryPath() & "mtf4.tmp", unicode)
+            MTF4File = New Xml.XmlTextWriter(RealDirectoryPath() & "mtf4.tmp", unicode)
             ' Indentation only adds whitespace between elements. It does not change any attribute
             ' value.
             MTF4File.Formatting = Xml.Formatting.Indented
@@ -452,6 +453,12 @@ Partial Module MyTaxFriendModule
             ' Any exception while the XML is being written ends up here, and mtf4.dat has not been
             ' touched yet. An error while deleting the partial mtf4.tmp is ignored, so the user
             ' still gets the message below.
+            If showprogress Then SaveProgressForm.Close()
+            Try
+                If MTF4File IsNot Nothing Then MTF4File.Close()
+            Catch closeMsg As Exception
+
+            End Try
             Try
                 My.Computer.FileSystem.DeleteFile(RealDirectoryPath() & "mtf4.tmp")
             Catch subMsg As Exception
