@@ -43,6 +43,7 @@ Partial Module MyTaxFriendModule
 
         If My.Computer.FileSystem.FileExists(RealDirectoryPath() & "services_new.dat") = True Then
             Dim reader As XmlReader = New XmlTextReader(RealDirectoryPath() & "services_new.dat")
+            Try
             While reader.Read()
                 If reader.NodeType = XmlNodeType.Element Then
                     If reader.Name = "Service" Then
@@ -73,7 +74,9 @@ Partial Module MyTaxFriendModule
                     End If
                 End If
             End While
+            Finally
             reader.Close()
+            End Try
         End If
     End Sub
 
@@ -127,7 +130,8 @@ Partial Module MyTaxFriendModule
         If Import.Count > 7 Then CommandsSettings_ShowOnlyCommands = CBool(Import(7))
         If Import.Count > 8 Then FillFromTo_SeparatedString_StringList(Import(8), FavoritesList)
         If Import.Count > 9 Then CommandsSettings_IsAllDataCrypt = CBool(Import(9))
-        If Import.Count > 10 Then CommandsSettings_AADEBI_Username = Import(10) : CommandsSettings_AADEBI_Password = Import(11)
+        If Import.Count > 10 Then CommandsSettings_AADEBI_Username = Import(10)
+        If Import.Count > 11 Then CommandsSettings_AADEBI_Password = Import(11)
         If Import.Count > 12 Then CommandsSettings_ShowInactiveUsers = CBool(Import(12))
         If Import.Count > 13 Then CommandsSettings_SeleniumWaitTime = CInt(Import(13))
         If Import.Count > 14 Then CommandsSettings_AppBarActivation = CBool(Import(14))
