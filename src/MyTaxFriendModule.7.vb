@@ -331,17 +331,23 @@ Partial Module MyTaxFriendModule
 
             ' A missing uninstall key is skipped, not treated as an error.
             If (rk2 Is Nothing) Then
+                rk.Close()
                 Continue For
             End If
 
             For Each skName As String In rk2.GetSubKeyNames()
                 Dim sk As Microsoft.Win32.RegistryKey = rk2.OpenSubKey(skName)
                 Dim appName As String = CStr(sk.GetValue("DisplayName", ""))
+                sk.Close()
 
                 If appName.Contains("Google Chrome") Then
+                    rk2.Close()
+                    rk.Close()
                     Return True
                 End If
             Next
+            rk2.Close()
+            rk.Close()
         Next
 
         Return False
