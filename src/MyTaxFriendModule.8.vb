@@ -520,7 +520,7 @@ Partial Module MyTaxFriendModule
         'Συμπλήρωσε το ListView με τα παιδιά
         With thelistview
             .Items.Clear()
-            If MyTaxFriendModule.ChildrenInfo.Count = 0 Then Exit Sub
+            If MyTaxFriendModule.ChildrenInfo.Count > 0 Then
             .BeginUpdate()
             For i = 0 To MyTaxFriendModule.ChildrenInfo.Count - 1
                 If MyTaxFriendModule.ChildrenInfo(i).AFMOwner = theownerafm Then
@@ -540,9 +540,10 @@ Partial Module MyTaxFriendModule
                 End If
             Next
             .EndUpdate()
+            End If
 
-            ' The count is read from UserEdit.UserChildrenInfoListView, not from thelistview. When
-            ' ChildrenInfo is empty the early exit leaves this label as it was.
+            ' The count is read from UserEdit.UserChildrenInfoListView, not from thelistview, and
+            ' the label is updated even when ChildrenInfo is empty.
             If UserEdit.UserChildrenInfoListView.Items.Count = 1 Then
                 UserEdit.ChildrenTotalToolStripStatusLabel.Text = CStr(UserEdit.UserChildrenInfoListView.Items.Count) & " παιδί"
             Else
