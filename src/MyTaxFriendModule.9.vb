@@ -367,9 +367,9 @@ Partial Module MyTaxFriendModule
     End Class
     Public Sub ListsActions_MoveUp(ByVal thelist As System.Windows.Forms.ListView)
         With thelist
-            For Each item As ListViewItem In .Items
-                If item.Selected Then
-                    MoveListViewItemUp(thelist, item.Index)
+            For i As Integer = 0 To .Items.Count - 1
+                If .Items(i).Selected AndAlso (i = 0 OrElse Not .Items(i - 1).Selected) Then
+                    MoveListViewItemUp(thelist, i)
                 End If
             Next
         End With
@@ -380,7 +380,7 @@ Partial Module MyTaxFriendModule
             ' would push one selected item all the way to the end.
             For i As Integer = .Items.Count - 1 To 0 Step -1
                 With .Items(i)
-                    If .Selected Then
+                    If .Selected AndAlso (i = thelist.Items.Count - 1 OrElse Not thelist.Items(i + 1).Selected) Then
                         MoveListViewItemDown(thelist, .Index)
                     End If
                 End With

@@ -320,7 +320,12 @@ Public Class ToolsTests
         Ui.Run(Sub()
                    For Each i As ListViewItem In x.AllFieldsListView.Items : i.Selected = {"AFM", "Eponimo"}.Contains(i.SubItems(1).Text) : Next
                    x.AllFields_MoveToolStripButton.PerformClick()
+                   ' both fields selected: moving the block up or down keeps their order
+                   For Each i As ListViewItem In x.ExportFieldsListView.Items : i.Selected = True : Next
+                   x.ExportFields_MoveUpToolStripButton.PerformClick()
                End Sub)
+        Assert.Equal("ΑΦΜ", Ui.Run(Function() x.ExportFieldsListView.Items(0).Text))
+        Ui.Run(Sub() x.ExportFields_MoveDownToolStripButton.PerformClick())
         For Each target In {csv, xlsx}
             Click(Function() If(target = csv, x.DoExport_CSVToolStripButton, x.DoExport_XSLXToolStripButton))
             SaveAs(target)
