@@ -50,9 +50,9 @@ Public Class PrintClientForm
         If My.Computer.FileSystem.FileExists(SaveToolStripButton.Tag) Then
             With FormTextRichTextBox
                 Try
-                    Dim reader As IO.StreamReader = IO.File.OpenText(SaveToolStripButton.Tag)
-                    .Rtf = reader.ReadToEnd()
-                    reader.Close()
+                    Using reader As IO.StreamReader = IO.File.OpenText(SaveToolStripButton.Tag)
+                        .Rtf = reader.ReadToEnd()
+                    End Using
                 Catch ex As Exception
                     MsgBox("Αποτυχία κατά το άνοιγμα του αρχείου φόρμας." & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Πρόβλημα")
                 End Try
@@ -68,6 +68,10 @@ Public Class PrintClientForm
                 Dim z As String = InputBox("Γράψτε τον τίτλο της φόρμας. Με το όνομα αυτό θα εμφανίζεται στο μενού εκτύπωσης.", "Νέα φόρμα")
                 ' An empty title cancels the save and leaves Tag empty.
                 If z = "" Then Exit Sub
+                If z.IndexOfAny(IO.Path.GetInvalidFileNameChars()) >= 0 Then
+                    MsgBox("Ο τίτλος περιέχει χαρακτήρες που δεν επιτρέπονται σε όνομα αρχείου.", MsgBoxStyle.Exclamation, "Πρόβλημα")
+                    Exit Sub
+                End If
                 .Tag = RealDirectoryPath() & "\clientforms\" & z & ".rtf"
                 Me.Text = "Εκτύπωση φόρμας στοιχείων [" & z & ".rtf]"
             End If
@@ -91,6 +95,11 @@ Public Class PrintClientForm
 
         ' Saves before filling in client data, so the stored template keeps its placeholders.
         SaveToolStripButton.PerformClick()
+
+        If SaveToolStripButton.Tag = "" Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         With FormTextRichTextBox
             .Rtf = FormClientInfoReplaced(.Rtf)
