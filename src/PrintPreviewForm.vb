@@ -22,7 +22,7 @@ Public Class PrintPreviewForm
         Debug.Print(m.ToString())
         If m.Msg = WM_MOUSEWHEEL Then
             ' WParam's high word is the signed wheel delta; negative means rolled toward the user.
-            Dim nDt As Integer = CInt(m.WParam.ToInt32() >> 16)
+            Dim nDt As Integer = CInt((m.WParam.ToInt64() << 32) >> 48)
             If nDt < 0 Then
                 SendMessage(PrintPreviewControl.Handle, WM_VSCROLL, SB_PAGEDOWN, IntPtr.Zero)
             Else
