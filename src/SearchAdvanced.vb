@@ -143,6 +143,12 @@ Public Class SearchAdvanced
             MsgBox("Δεν έχετε αναγράψει ημερομηνία σε πεδίο αναζήτησης βάσει ημερομηνίας.", MsgBoxStyle.Critical, "Ελλειπή στοιχεία")
             Exit Sub
         End If
+        ' Contains("number") covers number and car_number, so CInt in SearchProcedure gets a
+        ' valid integer.
+        If GetIndexOfFieldsType(SearchFilterAdd_FieldsComboBox.Text).Contains("number") = True And Not IsIntegerValue(SearchFilterAdd_ValueComboBox.Text) Then
+            MsgBox("Δεν έχετε αναγράψει αριθμό σε πεδίο αναζήτησης βάσει αριθμού.", MsgBoxStyle.Critical, "Ελλειπή στοιχεία")
+            Exit Sub
+        End If
 
         With SearchFilterAddListView
             .Items.Add(SearchFilterAdd_FieldsComboBox.Text)
@@ -150,6 +156,15 @@ Public Class SearchAdvanced
             .Items(.Items.Count - 1).SubItems.Add(SearchFilterAdd_ValueComboBox.Text)
         End With
     End Sub
+
+    Private Function IsIntegerValue(Text As String) As Boolean
+        Try
+            Dim N As Integer = CInt(Text)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 
     Private Sub SearchProcedure()
         ' Flag holds one entry per filter: 1 means the current client has not met that filter yet,
