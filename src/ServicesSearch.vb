@@ -215,7 +215,7 @@ Public Class ServicesSearch
     ' κουμπί αποθήκευσης
     Private Sub FavoritesMenu_SaveToolStripButton_Click(sender As Object, e As EventArgs) Handles FavoritesMenu_SaveToolStripButton.Click
         With FavoritesListView
-            FavoritesList.Clear() : If .Items.Count = 0 Then Exit Sub
+            FavoritesList.Clear()
             For i = 0 To .Items.Count - 1
                 FavoritesList.Add(.Items(i).Text)
             Next

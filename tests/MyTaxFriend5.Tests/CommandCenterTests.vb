@@ -267,6 +267,12 @@ Public Class CommandCenterTests
         Assert.Equal({second}, Ui.Run(Function() FavoritesList.ToArray()))
         Assert.Equal(second, File.ReadAllLines(StartTests.AppDir & "settings.dat")(8))
         Assert.Equal(1, Ui.Run(Function() F.MainWindow.UsersActions_FavoritesToolStripMenuItem.DropDownItems.Count))
+        pick(s.FavoritesListView, 0) ' the last favourite deleted is saved too
+        deleting = Start(Sub() s.FavoritesMenu_DeleteToolStripButton.PerformClick())
+        Assert.True(Ui.Answer("Θέλετε να διαγράψετε", DialogResult.Yes))
+        Finished(deleting)
+        Assert.Equal("", File.ReadAllLines(StartTests.AppDir & "settings.dat")(8))
+        Assert.Equal(0, Ui.Run(Function() F.MainWindow.UsersActions_FavoritesToolStripMenuItem.DropDownItems.Count))
         pick(s.SearchListView, 0) : Ui.Post(Sub() CallHidden(s, "SearchListView_DoubleClick", s.SearchListView, EventArgs.Empty))
         Dim cc = Opened(search)
         Assert.Equal(GetServiceName("Taxisnet_MyThermansi"), Ui.Run(Function() cc.InfoListView.Items(1).Text))
