@@ -64,6 +64,7 @@ Partial Public Class UserEdit
 
         ' Throws WebDriverTimeoutException if the page does not report complete within the
         ' 10-second wait.
+        Try
         wait.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString = "complete")
 
         Dim TaxisUsername As IWebElement = driver.FindElement(By.Id("username"))
@@ -81,6 +82,10 @@ Partial Public Class UserEdit
         End If
 
         wait.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString = "complete")
+        Catch ex As Exception
+            driver.Quit()
+            Throw
+        End Try
 
         ' Finding the error label means the login was rejected. NoSuchElementException means no
         ' error is shown, and execution continues. Any other exception propagates.
