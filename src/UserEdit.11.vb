@@ -41,21 +41,27 @@ Partial Public Class UserEdit
             Dim ChromeInstance As IWebDriver = New ChromeDriver(ChromeService, eChromeOptions)
 
             Dim CromeWait = New WebDriverWait(ChromeInstance, TimeSpan.FromSeconds(10))
-            ChromeInstance.Navigate().GoToUrl("https://www1.aade.gr/sgsisapps/plcs")
+            Try
+                ChromeInstance.Navigate().GoToUrl("https://www1.aade.gr/sgsisapps/plcs")
 
-            CromeWait.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+                CromeWait.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
 
-            'Type credential
-            SendKeys.SendWait(GetPassWithoutSpecialChars(UserTaxisUsernameTextBox.Text))
-            ' SendKeys types into whichever window has focus, so this relies on the freshly loaded
-            ' login page having its username field focused. TAB then moves to the password field.
-            SendKeys.Send("{TAB}")
-            ' SendKeys reads + ^ % ~ ( ) { } [ ] as key commands, not literal text.
-            SendKeys.SendWait(GetPassWithoutSpecialChars(UserTaxisPasswordTextBox.Text))
-            SendKeys.Send("{ENTER}")
+                'Type credential
+                SendKeys.SendWait(GetPassWithoutSpecialChars(UserTaxisUsernameTextBox.Text))
+                ' SendKeys types into whichever window has focus, so this relies on the freshly loaded
+                ' login page having its username field focused. TAB then moves to the password field.
+                SendKeys.Send("{TAB}")
+                ' SendKeys reads + ^ % ~ ( ) { } [ ] as key commands, not literal text.
+                SendKeys.SendWait(GetPassWithoutSpecialChars(UserTaxisPasswordTextBox.Text))
+                SendKeys.Send("{ENTER}")
 
-            'Wait for the page to load
-            Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime)
+                'Wait for the page to load
+                Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime)
+            Catch ex As Exception
+                ChromeInstance.Quit()
+                Me.Cursor = Cursors.Default
+                Throw
+            End Try
 
             Try
                 'Selecting the property to fill the data
@@ -278,19 +284,25 @@ Partial Public Class UserEdit
             ChromeOptions.AddArgument("--disable-notifications")
             ChromeOptions.AddUserProfilePreference("profile.default_content_setting_values.notifications", 2)
             Dim ChromeInstance As IWebDriver = New ChromeDriver(ChromeService, ChromeOptions)
-
-            'Navigate to the target page
-            ChromeInstance.Navigate().GoToUrl("https://www.idika.org.gr/EfkaServices/Application/MyDashboard.aspx")
-
-            ' !!! Click the login button first to access the credential form !!!
-            Dim LoginButton As IWebElement = ChromeInstance.FindElement(By.Id("ContentPlaceHolder1_btnGGPSAuth_I"))
             Dim CromeWait = New WebDriverWait(ChromeInstance, TimeSpan.FromSeconds(10))
 
-            ' A script click fires even when the button is covered or not yet interactable.
-            CType(ChromeInstance, IJavaScriptExecutor).ExecuteScript("arguments[0].click();", LoginButton)
+            Try
+                'Navigate to the target page
+                ChromeInstance.Navigate().GoToUrl("https://www.idika.org.gr/EfkaServices/Application/MyDashboard.aspx")
 
-            'Wait for the page to load
-            CromeWait.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+                ' !!! Click the login button first to access the credential form !!!
+                Dim LoginButton As IWebElement = ChromeInstance.FindElement(By.Id("ContentPlaceHolder1_btnGGPSAuth_I"))
+
+                ' A script click fires even when the button is covered or not yet interactable.
+                CType(ChromeInstance, IJavaScriptExecutor).ExecuteScript("arguments[0].click();", LoginButton)
+
+                'Wait for the page to load
+                CromeWait.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+            Catch ex As Exception
+                ChromeInstance.Quit()
+                Me.Enabled = True
+                Throw
+            End Try
 
             'Type credential
             Try
@@ -326,7 +338,13 @@ Partial Public Class UserEdit
             End Try
 
             'Wait for the page to load
-            CromeWait.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+            Try
+                CromeWait.Until(Function(d) DirectCast(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+            Catch ex As Exception
+                ChromeInstance.Quit()
+                Me.Enabled = True
+                Throw
+            End Try
 
             Try
                 'Browing for AMKA and clicking on label to go to next page
@@ -343,7 +361,13 @@ Partial Public Class UserEdit
             Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime + 3000)
 
             'Direct chrome to the insurance history page
-            ChromeInstance.Navigate().GoToUrl("https://www.idika.org.gr/EfkaServices/Application/InsuranceHistory.aspx")
+            Try
+                ChromeInstance.Navigate().GoToUrl("https://www.idika.org.gr/EfkaServices/Application/InsuranceHistory.aspx")
+            Catch ex As Exception
+                ChromeInstance.Quit()
+                Me.Enabled = True
+                Throw
+            End Try
 
             'Wait for the page to load
             Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime)
