@@ -44,7 +44,14 @@ Partial Public Class UserEdit
         mychromeoptions.AddAdditionalOption("useAutomationExtension", False)
         Dim driver As IWebDriver = New ChromeDriver(defaultService, mychromeoptions)
         Dim js As IJavaScriptExecutor = driver
-        driver.Navigate.GoToUrl("https://myergani.gov.gr")
+        Try
+            driver.Navigate.GoToUrl("https://myergani.gov.gr")
+        Catch ex As Exception
+            driver.Quit()
+            Enabled = True
+            MsgBox("Πρόβλημα κατά την είσοδο. Η διαδικασία θα διακοπεί.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Ξαναπροσπαθήστε")
+            Exit Sub
+        End Try
         ' A CancelAll check follows each stage so a cancel takes effect between page loads, and
         ' the browser is always quit before leaving.
         If CancelAll = True Then
@@ -188,13 +195,21 @@ Partial Public Class UserEdit
         mychromeoptions.AddExcludedArgument("enable-automation")
         mychromeoptions.AddAdditionalOption("useAutomationExtension", False)
         Dim driver As IWebDriver = New ChromeDriver(defaultService, mychromeoptions)
-        driver.Navigate.GoToUrl("https://publicity.businessportal.gr/")
+        Try
+            driver.Navigate.GoToUrl("https://publicity.businessportal.gr/")
 
-        Dim js As IJavaScriptExecutor = driver
-        Dim wait As New WebDriverWait(driver, TimeSpan.FromSeconds(10))
-        ' Waits up to 10 seconds for the page to finish loading before the search box is looked
-        ' up.
-        wait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+            Dim js As IJavaScriptExecutor = driver
+            Dim wait As New WebDriverWait(driver, TimeSpan.FromSeconds(10))
+            ' Waits up to 10 seconds for the page to finish loading before the search box is looked
+            ' up.
+            wait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Catch ex As Exception
+            driver.Quit()
+            Cursor = Cursors.Default
+            Enabled = True
+            MsgBox("Πρόβλημα στη σελίδα αναζήτησης. Η διαδικασία θα διακοπεί.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Ξαναπροσπαθήστε")
+            Exit Sub
+        End Try
 
         Try
             Dim SearchItemElement As IWebElement = driver.FindElement(By.Id("AutocompleteSearchItem"))
