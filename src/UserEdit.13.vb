@@ -48,15 +48,17 @@ Partial Public Class UserEdit
         ChromeOptions.AddExcludedArgument("enable-automation")
         ChromeOptions.AddAdditionalOption("useAutomationExtension", False)
 
-        Dim SeleniumDriver As IWebDriver = New ChromeDriver(ChromeService, ChromeOptions)
-
-        SeleniumDriver.Navigate().GoToUrl("https://www.epidomastegasis.gr/pub/Account/Login")
+        Dim SeleniumDriver As IWebDriver = Nothing
 
         Try
+            SeleniumDriver = New ChromeDriver(ChromeService, ChromeOptions)
+
+            SeleniumDriver.Navigate().GoToUrl("https://www.epidomastegasis.gr/pub/Account/Login")
+
             SeleniumDriver.FindElement(By.XPath("//button[@id='Gsis.OAuth2']")).Click()
             Thread.Sleep(CommandsSettings_SeleniumWaitTime)
         Catch ex As Exception
-            SeleniumDriver.Quit()
+            If SeleniumDriver IsNot Nothing Then SeleniumDriver.Quit()
             Me.Enabled = True
             MsgBox("Πρόβλημα στη σελίδα. Η διαδικασία θα διακοπεί.", vbCritical + vbOKOnly, "Ξαναπροσπαθήστε")
             Exit Sub
