@@ -51,11 +51,19 @@ Partial Public Class UserEdit
 
             'Browser
             '----------------------------------------------------------------------------------------
-            Dim ChromeBrowser1 As IWebDriver = New ChromeDriver(ChromeService1, ChromeOptions1)
+            Dim ChromeBrowser1 As IWebDriver = Nothing
+            Try
+                ChromeBrowser1 = New ChromeDriver(ChromeService1, ChromeOptions1)
 
-            'GoTo Login Page
-            '----------------------------------------------------------------------------------------
-            ChromeBrowser1.Navigate().GoToUrl("https://www.idika.gr/kot/Account/Login")
+                'GoTo Login Page
+                '----------------------------------------------------------------------------------------
+                ChromeBrowser1.Navigate().GoToUrl("https://www.idika.gr/kot/Account/Login")
+            Catch ex As Exception
+                If ChromeBrowser1 IsNot Nothing Then ChromeBrowser1.Quit()
+                Enabled = True
+                MsgBox("Πρόβλημα στη σελίδα. Η διαδικασία θα διακοπεί.", MsgBoxStyle.Critical, "Ξαναπροσπαθήστε")
+                Exit Sub
+            End Try
 
             '1st step - Tap to continue with TaxisNet
             '-----------------------------------------------------------------
@@ -151,7 +159,7 @@ Partial Public Class UserEdit
                     UserEpidomaKOTCreateDateDateTimePicker.Value = GetDateValueFromString(Date1)
                     UserEpidomaKOTCreateDateDateTimePicker.CustomFormat = "dd/MM/yyyy"
                 Catch ex As Exception
-                    Clear_UserEpidomaKOTCreateDateButton.PerformClick()
+                    Clear_UserEpidomaKOTCreateDateButton_Click(Clear_UserEpidomaKOTCreateDateButton, EventArgs.Empty)
                 End Try
             Catch ex As Exception
                 ChromeBrowser1.Quit()
@@ -211,11 +219,19 @@ Partial Public Class UserEdit
 
             'Browser
             '----------------------------------------------------------------------------------------
-            Dim ChromeBrowser1 As IWebDriver = New ChromeDriver(ChromeService1, ChromeOptions1)
+            Dim ChromeBrowser1 As IWebDriver = Nothing
+            Try
+                ChromeBrowser1 = New ChromeDriver(ChromeService1, ChromeOptions1)
 
-            'GoTo Login Page of the current year
-            '----------------------------------------------------------------------------------------
-            ChromeBrowser1.Navigate().GoToUrl("https://www.idika.gr/epidomapaidiou/" & Date.Now.Year.ToString.Trim & "/Account/Login")
+                'GoTo Login Page of the current year
+                '----------------------------------------------------------------------------------------
+                ChromeBrowser1.Navigate().GoToUrl("https://www.idika.gr/epidomapaidiou/" & Date.Now.Year.ToString.Trim & "/Account/Login")
+            Catch ex As Exception
+                If ChromeBrowser1 IsNot Nothing Then ChromeBrowser1.Quit()
+                Enabled = True
+                MsgBox("Πρόβλημα στη σελίδα. Η διαδικασία θα διακοπεί.", MsgBoxStyle.Critical, "Ξαναπροσπαθήστε")
+                Exit Sub
+            End Try
 
             '1st step - Choosing "Gsis.OAuth2" for gaining access
             '-----------------------------------------------------------------
