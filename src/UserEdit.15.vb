@@ -33,8 +33,18 @@ Partial Public Class UserEdit
         driver.Navigate().GoToUrl("https://www1.aade.gr/saadeapps3/myCAR")
 
         ' The keystrokes must not start before the login page has fully loaded, or they land
-        ' nowhere. This waits up to 10 seconds and throws past that.
-        driverWebDriverWait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        ' nowhere. This waits up to 10 seconds and ends the run past that.
+        Try
+            driverWebDriverWait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Catch ex As WebDriverTimeoutException
+            driver.Quit()
+            Cursor = Cursors.Default
+            Enabled = True
+            Activate()
+            Focus()
+            MsgBox("Πρόβλημα κατά τη σύνδεση. Η διαδικασία θα διακοπεί.", MsgBoxStyle.Critical, "Ξαναπροσπαθήστε")
+            Exit Sub
+        End Try
         ' SendKeys types into whichever window has focus, so this relies on the login page having
         ' put the cursor in the username field. SendWait waits for each text to be processed; the
         ' TAB and ENTER use Send, which does not.
@@ -284,7 +294,17 @@ Partial Public Class UserEdit
 
         driver.Navigate().GoToUrl("https://www1.aade.gr/saadeapps5/myThermansiApp-web/#/dhlwseis/welcome")
 
-        driverWait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Try
+            driverWait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Catch ex As WebDriverTimeoutException
+            driver.Quit()
+            Cursor = Cursors.Default
+            Enabled = True
+            Activate()
+            Focus()
+            MsgBox("Πρόβλημα κατά τη σύνδεση. Η διαδικασία θα διακοπεί.", MsgBoxStyle.Critical, "Ξαναπροσπαθήστε")
+            Exit Sub
+        End Try
 
         Try
             SendKeys.SendWait(GetPassWithoutSpecialChars(UserTaxisUsernameTextBox.Text))
