@@ -68,13 +68,13 @@ Partial Public Class UserEdit
             Exit Sub
         End If
 
-        ' Waits up to 10 seconds for document.readyState to report "complete". This wait sits
-        ' outside the Try, so a timeout is not handled by the Catch below.
-        DriverWait.Until(Function(d As IWebDriver)
-                             Return (CType(d, IJavaScriptExecutor)).ExecuteScript("return document.readyState").ToString() = "complete"
-                         End Function)
-
         Try
+
+            ' Waits up to 10 seconds for document.readyState to report "complete". This wait sits
+            ' inside the Try, so a timeout is handled by the Catch below.
+            DriverWait.Until(Function(d As IWebDriver)
+                                 Return (CType(d, IJavaScriptExecutor)).ExecuteScript("return document.readyState").ToString() = "complete"
+                             End Function)
 
             Dim btnLoginTaxis As IWebElement = chromeDriver.FindElement(By.XPath("//h5[contains(text(),'Είσοδος με κωδικούς TaxisNet')]"))
             btnLoginTaxis.Click()
@@ -362,9 +362,9 @@ Partial Public Class UserEdit
             Dim SchoolNameFinal As String = DataChildNow.SchoolName
             Dim SchoolNewIndex As String = ""
 
-            Dim SplittedText As String() = Split("-", " ")
+            Dim SplittedText As String() = Split(SchoolNameFinal, "-")
 
-            If SplittedText.Length > 2 Then
+            If SplittedText.Length > 1 Then
                 If IsNumeric(SplittedText(0)) Then
                     SchoolNewIndex = SplittedText(0) + "-"
                 End If
@@ -417,6 +417,7 @@ Partial Public Class UserEdit
         ' travels with the next call on it. The header must be added after the scope exists and
         ' before rgWsPublic2AfmMethod is called.
         Dim _operationScope = New OperationContextScope(myServiceClient.InnerChannel)
+        Try
 
         ' Stored credentials are passed through DecryptMe just before they go into the WS-Security
         ' header.
@@ -425,7 +426,7 @@ Partial Public Class UserEdit
         OperationContext.Current.OutgoingMessageHeaders.Add(WsSecurityHeader_Obj)
 
         Dim RequestType = New MyTaxFriend5.AADE_BI.rgWsPublic2AfmMethodRequestType
-        Dim InputRec = New MyTaxFriend5.AADE_BI.rg_ws_public2_input_rtType With {.afm_called_by = "", .afm_called_for = UserAFMTextBox.Text, .as_on_date = CType("2024-01-30", DateTime)}
+        Dim InputRec = New MyTaxFriend5.AADE_BI.rg_ws_public2_input_rtType With {.afm_called_by = "", .afm_called_for = UserAFMTextBox.Text, .as_on_date = DateTime.Today}
 
         RequestType.INPUT_REC = InputRec
 
@@ -452,11 +453,11 @@ Partial Public Class UserEdit
         Try
 
             ' stop_date has no value for a business that is still active. Reading .Value then
-            ' throws, and the picker keeps whatever it held.
+            ' throws, and the Catch resets the picker to blank.
             UserEpagelmaDiakopiDateTimePicker.Value = bsRec.stop_date.Value
 
         Catch ex As Exception
-
+            FillDateValueOrBlank(DateSerial(1900, 1, 1), UserEpagelmaDiakopiDateTimePicker)
         End Try
 
         ' Only for a record flagged "ΜΗ ΦΠ" does the registered name replace the surname.
@@ -523,6 +524,11 @@ Partial Public Class UserEdit
         HasChanges = True
 
         Cursor = Cursors.Default
+        Finally
+            _operationScope.Dispose()
+            If myServiceClient.State = CommunicationState.Faulted Then myServiceClient.Abort() Else myServiceClient.Close()
+            Cursor = Cursors.Default
+        End Try
     End Sub
     Private Sub ClearFPAActiveButton_Click(sender As Object, e As EventArgs) Handles ClearFPAActiveButton.Click
         ' Index -1 clears the selection, so neither VAT option is chosen.
