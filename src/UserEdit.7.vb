@@ -384,6 +384,8 @@ Partial Public Class UserEdit
 
         End If
 
+        CodesHospitalsTotals()
+
     End Sub
 
     Private Sub Codes_HospitalsListView_DoubleClick(sender As Object, e As EventArgs) Handles Codes_HospitalsListView.DoubleClick
