@@ -62,7 +62,13 @@ Partial Public Class UserEdit
         Dim driver As IWebDriver
         driver = New ChromeDriver(chromeService, op)
 
-        driver.Navigate().GoToUrl("https://www.amka.gr/")
+        Try
+            driver.Navigate().GoToUrl("https://www.amka.gr/")
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            driver.Quit()
+            Exit Sub
+        End Try
 
         Dim js As IJavaScriptExecutor = CType(driver, IJavaScriptExecutor)
         Dim setValueScript As String =
@@ -96,7 +102,7 @@ Partial Public Class UserEdit
             Dim hmerominiagennisis As IWebElement = driver.FindElement(By.Id("amka-birth-date"))
             hmerominiagennisis.Clear()
             ' The site expects the birth date typed as day, then month, then year.
-            hmerominiagennisis.SendKeys(UserHmerominiaGennisisDateTimePicker.Value.ToString("dd") & UserHmerominiaGennisisDateTimePicker.Value.ToString("MM ") & UserHmerominiaGennisisDateTimePicker.Value.ToString("yyyy"))
+            hmerominiagennisis.SendKeys(UserHmerominiaGennisisDateTimePicker.Value.ToString("dd") & UserHmerominiaGennisisDateTimePicker.Value.ToString("MM") & UserHmerominiaGennisisDateTimePicker.Value.ToString("yyyy"))
 
             Dim patras As IWebElement = driver.FindElement(By.Id("amka-father-name"))
             patras.Clear()
@@ -114,7 +120,9 @@ Partial Public Class UserEdit
             js.ExecuteScript("arguments[0].click();", AfmInput)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            driver.Quit()
             MsgBox("Πρόβλημα κατά την συμπλήρωση των στοιχείων.", MsgBoxStyle.Critical, "Αποτυχημένη ενέργεια")
+            Exit Sub
         End Try
 
         System.Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime - 500)
