@@ -39,7 +39,10 @@ Partial Public Class UserEdit
         ' Excluding "enable-automation" removes Chrome's automated-control infobar from the page.
         AADEComRegChromeOptions.AddExcludedArgument("enable-automation")
         AADEComRegChromeOptions.AddAdditionalOption("useAutomationExtension", False)
-        Dim AADEComRegUserPasteDriver As IWebDriver = New ChromeDriver(AADEComRegchromeDriverService, AADEComRegChromeOptions)
+        Dim AADEComRegUserPasteDriver As IWebDriver = Nothing
+        Dim AADEComRegWaitShown As Boolean = False
+        Try
+        AADEComRegUserPasteDriver = New ChromeDriver(AADEComRegchromeDriverService, AADEComRegChromeOptions)
         Dim AADEComRegUserPasteDriverWebDriverWait As New WebDriverWait(AADEComRegUserPasteDriver, TimeSpan.FromSeconds(10))
 
         AADEComRegUserPasteDriver.Navigate().GoToUrl("https://www1.aade.gr/saadeapps3/comregistry")
@@ -54,7 +57,10 @@ Partial Public Class UserEdit
         SendKeys.SendWait(GetPassWithoutSpecialChars(UserTaxisUsernameTextBox.Text))
         SendKeys.Send("{TAB}")
         SendKeys.SendWait(GetPassWithoutSpecialChars(UserTaxisPasswordTextBox.Text))
-        SendKeys.Send("{ENTER}")
+        SendKeys.SendWait("{ENTER}")
+        ' The login page stays loaded until the reply comes, so the pause gives the reply page
+        ' time to replace it before readyState is read.
+        System.Threading.Thread.Sleep(CommandsSettings_SeleniumWaitTime)
 
         ' This waits for the page that follows the login submission before the error label is
         ' checked.
@@ -79,7 +85,7 @@ Partial Public Class UserEdit
         ' wait dialog is shown while fields are read. This happens only after login, because login
         ' needs the browser in the foreground.
         If Not MainWindow.AdminTools_ShowSeleniuimBrowserToolStripMenuItem.Checked Then
-            AADEComRegUserPasteDriver.Manage().Window.Minimize() : Wait.CallerForm = Me : Wait.DisplayWait("getinfo", False)
+            AADEComRegUserPasteDriver.Manage().Window.Minimize() : Wait.CallerForm = Me : Wait.DisplayWait("getinfo", False) : AADEComRegWaitShown = True
         End If
 
         '   ------------------------
@@ -347,5 +353,17 @@ Partial Public Class UserEdit
             Cursor = Cursors.Default : Enabled = True : Activate() : Focus()
         End If
         Return True
+        Catch AADEComRegEx As Exception
+            Try
+                If AADEComRegUserPasteDriver IsNot Nothing Then AADEComRegUserPasteDriver.Quit()
+            Catch
+            End Try
+            If AADEComRegWaitShown Then
+                Wait.CloseWait()
+            Else
+                Cursor = Cursors.Default : Enabled = True : Activate() : Focus()
+            End If
+            Throw
+        End Try
     End Function
 End Class
