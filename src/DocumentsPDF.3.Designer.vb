@@ -1,4 +1,0 @@
-Partial Class DocumentsPDF
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class UserEdit
-    Inherits System.Windows.Forms.Form
-
-End Class
