@@ -1,6 +1,6 @@
 ' Stand-in for one member of Visual Basic's runtime under Mono: My.Computer.Network.DownloadFile with
 ' showUI:=True. Mono's own progress dialog for it throws NullReferenceException (its controls are
-' never created), so the update download (MainWindow.2.vb) stopped; here the file downloads
+' never created), so the update download (MainWindow.StartOfDay.vb) stopped; here the file downloads
 ' without the dialog. Compiled into the program (it extends the program's My.Computer).
 Namespace My
     Partial Friend Class MyComputer
