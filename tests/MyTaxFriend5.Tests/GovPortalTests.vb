@@ -5,7 +5,7 @@ Imports System.Threading
 Imports MyTaxFriend5.MyTaxFriendModule
 
 ''' <summary>
-''' The card's portal jobs of issue 8 (D3 ΕΜΕΠ, D4 ΑΜΚΑ, D12 employer, D14–D17 OPEKA, D20/D21 car, D22 school,
+''' The card's portal jobs (D3 ΕΜΕΠ, D4 ΑΜΚΑ, D12 employer, D14–D17 OPEKA, D20/D21 car, D22 school,
 ''' D23 disability) through the program's own code, against the portal stand-in (Chrome through the wrappers of
 ''' stubs/chrome). papadopoulos/pass1 has data on every portal, nikolaou/pass2 on none. The jobs run in the
 ''' office's culture (el-GR): D21 reads its date with CDate. Module fields are put back afterwards, and
