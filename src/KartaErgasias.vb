@@ -465,7 +465,7 @@ Public Class KartaErgasias
             {"downloadPath", localdirpath}
         }
 
-        Dim driver As New ChromeDriver(theoptions)
+        Dim driver As New ChromeDriver(aservice, theoptions)
         driver.ExecuteCdpCommand("Browser.setDownloadBehavior", parameters)
         driver.Navigate().GoToUrl("https://eservices.yeka.gr")
         Dim driverwait As New WebDriverWait(driver, TimeSpan.FromSeconds(10))
@@ -625,7 +625,7 @@ Public Class KartaErgasias
         {"downloadPath", localdirpath}
     }
 
-        Dim driver As New ChromeDriver(theoptions)
+        Dim driver As New ChromeDriver(aservice, theoptions)
         driver.ExecuteCdpCommand("Browser.setDownloadBehavior", parameters)
         driver.Navigate().GoToUrl("https://eservices.yeka.gr")
         Dim js As IJavaScriptExecutor = CType(driver, IJavaScriptExecutor)

@@ -187,8 +187,15 @@ Partial Public Class UserEdit
 
         Dim driver As IWebDriver = New ChromeDriver(service, options)
         Dim wait As New WebDriverWait(driver, TimeSpan.FromSeconds(10))
-        driver.Navigate().GoToUrl("https://www1.aade.gr/etak/")
-        wait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Try
+            driver.Navigate().GoToUrl("https://www1.aade.gr/etak/")
+            wait.Until(Function(d) CType(d, IJavaScriptExecutor).ExecuteScript("return document.readyState").ToString() = "complete")
+        Catch ex As Exception
+            driver.Quit()
+            Me.Cursor = Cursors.Default
+            MsgBox("Πρόβλημα κατά την άντληση στοιχείων. Η διαδικασία θα διακοπεί.", vbCritical, Title:="Λάθος")
+            Exit Sub
+        End Try
 
         ' These keystrokes go to whichever window has focus, not through the driver. The page must
         ' have the username field focused, and TAB moves to the password. SendKeys treats
