@@ -520,7 +520,6 @@ Partial Module MyTaxFriendModule
         'Συμπλήρωσε το ListView με τα παιδιά
         With thelistview
             .Items.Clear()
-            If MyTaxFriendModule.ChildrenInfo.Count > 0 Then
             .BeginUpdate()
             For i = 0 To MyTaxFriendModule.ChildrenInfo.Count - 1
                 If MyTaxFriendModule.ChildrenInfo(i).AFMOwner = theownerafm Then
@@ -540,7 +539,6 @@ Partial Module MyTaxFriendModule
                 End If
             Next
             .EndUpdate()
-            End If
 
             ' The count is read from UserEdit.UserChildrenInfoListView, not from thelistview, and
             ' the label is updated even when ChildrenInfo is empty.
