@@ -376,10 +376,12 @@ Partial Module MyTaxFriendModule
                     ' under UserInfo.
                     If xmlinfo.Name = "HeatInvoicesInfo" Then
                         If xmlinfo.AttributeCount > 0 Then
-                            ' Unlike the other numbers, InvoiceMoney and KoinoxristaMoney go
-                            ' through CDec with no fallback. CDec parses with the current
-                            ' culture's separators and throws InvalidCastException on an empty or
-                            ' non-numeric value, which ends the whole import at that point.
+                            ' InvoiceMoney and KoinoxristaMoney are parsed with the current
+                            ' culture's separators. An empty or non-numeric value reads as 0, so it
+                            ' does not end the whole import at that point.
+                            Dim invoicemoney As Decimal = 0, koinoxristamoney As Decimal = 0
+                            Decimal.TryParse(ValueDecryptedOrNot(xmlinfo.GetAttribute("InvoiceMoney")), invoicemoney)
+                            Decimal.TryParse(ValueDecryptedOrNot(xmlinfo.GetAttribute("KoinoxristaMoney")), koinoxristamoney)
                             Dim AddThis As New DataHeatInvoice With {
                                 .Year = ValueDecryptedOrNot(xmlinfo.GetAttribute("Year")),
                                 .ClientAFM = ValueDecryptedOrNot(xmlinfo.GetAttribute("ClientAFM")),
@@ -387,11 +389,11 @@ Partial Module MyTaxFriendModule
                                 .InvoiceCompany = ValueDecryptedOrNot(xmlinfo.GetAttribute("InvoiceCompany")),
                                 .InvoiceAFM = ValueDecryptedOrNot(xmlinfo.GetAttribute("InvoiceAFM")),
                                 .InvoiceDate = GetDateValueFromString(ValueDecryptedOrNot(xmlinfo.GetAttribute("InvoiceDate"))),
-                                .InvoiceMoney = CDec(ValueDecryptedOrNot(xmlinfo.GetAttribute("InvoiceMoney"))),
+                                .InvoiceMoney = invoicemoney,
                                 .IsKoinoxrista = GetBooleanValueOrFalse(ValueDecryptedOrNot(xmlinfo.GetAttribute("IsKoinoxrista"))),
                                 .KoinoxristaInvoice = ValueDecryptedOrNot(xmlinfo.GetAttribute("KoinoxristaInvoice")),
                                 .KoinoxristaDiaxeiristisAFM = ValueDecryptedOrNot(xmlinfo.GetAttribute("KoinoxristaDiaxeiristisAFM")),
-                                .KoinoxristaMoney = CDec(ValueDecryptedOrNot(xmlinfo.GetAttribute("KoinoxristaMoney"))),
+                                .KoinoxristaMoney = koinoxristamoney,
                                 .IsDone = GetBooleanValueOrFalse(ValueDecryptedOrNot(xmlinfo.GetAttribute("IsDone"))),
                                 .AttachmentFile = ValueDecryptedOrNot(xmlinfo.GetAttribute("AttachmentFile"))
                                 }

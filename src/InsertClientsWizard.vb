@@ -415,6 +415,8 @@ Public Class InsertClientsWizard
             End Try
 
             ' ΟΡΙΣΜΟΣ ΔΕΔΟΜΕΝΩΝ ΩΣΤΕ ΝΑ ΕΙΣΑΧΘΟΥΝ - ΓΡΑΜΜΗ ΓΡΑΜΜΗ
+            ' Known clients are filled on copies, so putting this list back undoes every row on a Cancel or an error.
+            Dim theusers As New List(Of DataUsers)(UsersInfo)
             For i As Integer = 0 To .Items.Count - 1
 
                 Dim thedata As New DataUsers ' ΑΞΙΟΠΟΙΗΣΗ ΝΕΟΥ ΠΡΟΣΩΡΙΝΟΥ ΔΕΔΟΜΕΝΩΝ
@@ -429,19 +431,20 @@ Public Class InsertClientsWizard
 
                         ' ΑΝΑΛΥΣΗ ΤΗΣ ΕΠΙΛΟΓΗΣ ΧΡΗΣΤΗ
                         If theresult = DialogResult.Yes Then
-                            thedata = UsersInfo(GetUserIndexsbyAFM(.Items(i).SubItems(col_AFM).Text))
+                            thedata = UsersInfo(GetUserIndexsbyAFM(.Items(i).SubItems(col_AFM).Text)).Clone()
                         End If
                         If theresult = DialogResult.No Then
                             Continue For ' ΠΡΟΧΩΡΑ ΣΤΗΝ ΕΠΟΜΕΝΗ ΓΡΑΜΜΗ
                         End If
                         If theresult = DialogResult.Cancel Then ' ΥΠΑΡΧΕΙ, ΑΚΥΡΩΣΩ ΟΛΗ ΤΗ ΔΙΑΔΙΚΑΣΙΑ ΚΑΙ ΔΕΝ ΕΙΣΑΓΩ ΤΙΠΟΤΕ
+                            UsersInfo.Clear() : UsersInfo.AddRange(theusers)
                             Return False
                         End If
 
                     Else ' ΜΕΤΑΦΕΡΕ ΤΑ ΥΠΑΡΧΟΝΤΑ ΤΙΜΕΣ ΤΩΝ ΔΕΔΟΜΕΝΩΝ ΩΣΤΕ ΝΑ ΜΗΝ ΕΞΑΦΑΝΙΣΤΟΥΝ ΟΙ ΥΠΑΡΧΟΝΤΕΣ
                         ' Starting from the stored record keeps every field the file does not map.
                         ' A new client starts from a fresh DataUsers instead.
-                        thedata = UsersInfo(GetUserIndexsbyAFM(.Items(i).SubItems(col_AFM).Text))
+                        thedata = UsersInfo(GetUserIndexsbyAFM(.Items(i).SubItems(col_AFM).Text)).Clone()
                     End If
                 End If
                 ' ΕΛΕΓΧΟΣ ΥΠΑΡΞΗΣ ΧΡΗΣΤΗ
@@ -614,6 +617,7 @@ Public Class InsertClientsWizard
 
                         Catch ex As Exception
                             MsgBox(ex.Message & vbCrLf & vbCrLf & "Πρόβλημα εισαγωγής δεδομένων στη γραμμή " & i & ". Η διαδικασία θα διακοπεί.", MsgBoxStyle.Critical, "Λάθος")
+                            UsersInfo.Clear() : UsersInfo.AddRange(theusers)
                             Return False
                         End Try
 

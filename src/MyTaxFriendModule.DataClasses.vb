@@ -30,6 +30,13 @@ Partial Module MyTaxFriendModule
                 Return Eponimo & " " & Onoma
             End Get
         End Property
+
+        ''' <summary>
+        ''' A copy of the client, which the import wizard fills in place of the stored record.
+        ''' </summary>
+        Public Function Clone() As DataUsers
+            Return CType(MemberwiseClone(), DataUsers)
+        End Function
     End Class
 
     Class DataCars

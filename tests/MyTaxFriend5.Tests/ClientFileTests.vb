@@ -56,6 +56,15 @@ Public Class ClientFileTests
         Assert.Equal("hpass", DecryptMe(HospitalsInfo.Single().Password))
         Assert.Equal(250.5D, HeatInvoicesInfo.Single().InvoiceMoney)
         Assert.True(HeatInvoicesInfo.Single().IsDone)
+        If Not encryptAll Then ' an invoice amount left empty in the file reads as 0, and the clients after it still load
+            NewClient("090000045", "ΔΗΜΟΥ")
+            Assert.True(ExportAll(False))
+            File.WriteAllText(AppDir & "mtf4.dat", File.ReadAllText(AppDir & "mtf4.dat").Replace("InvoiceMoney=""" & 250.5D.ToString() & """", "InvoiceMoney="""""), System.Text.Encoding.Unicode)
+            PassMePlease = ""
+            ImportAll()
+            Assert.Equal(0D, HeatInvoicesInfo.Single().InvoiceMoney)
+            Assert.Equal(2, UsersInfo.Count)
+        End If
         CommandsSettings_IsAllDataCrypt = True
     End Sub
 

@@ -277,7 +277,8 @@ Public Class ToolsTests
     End Sub
 
     ''' <summary>B8: a file with a line without ';' is refused at step 1; a good file's columns are mapped at step 2;
-    ''' step 3 backs up the client file, adds the new client, merges the known one and saves. The new client's card opens.</summary>
+    ''' step 3 backs up the client file, adds the new client, merges the known one and saves (a Cancel at the known one
+    ''' first adds nothing). The new client's card opens.</summary>
     <Fact>
     Public Sub ClientsAreImportedFromCsv()
         Dim csv = Path.Combine(Path.GetTempPath(), "clients.csv"), kinds = {"ΑΦΜ", "Επώνυμο", "Όνομα", "Ημερομηνία γέννησης"}
@@ -297,6 +298,15 @@ Public Class ToolsTests
                         w.ClientsColumnsValueComboBox.SelectedItem = kinds(i)
                         w.ClientsColumnsOrderButton.PerformClick()
                     Next
+                    w.AutomaticExistingClientCheckBox.Checked = False
+                    w.NextButton.PerformClick()
+                End Sub)
+        ' Cancel at the known client (the second row) leaves the new client of the first row out of the list
+        Assert.True(Reply("υπάρχει ήδη", DialogResult.Cancel))
+        Assert.True(SpinWait.SpinUntil(Function() Ui.Run(Function() GetUserIndexsbyAFM("090000045")) = -1, 5000))
+        For Each bak In Directory.GetFiles(AppDir, "mtf4_*.bak") : File.Delete(bak) : Next
+        Ui.Post(Sub()
+                    w.AutomaticExistingClientCheckBox.Checked = True
                     w.NextButton.PerformClick()
                 End Sub)
         Assert.True(SpinWait.SpinUntil(Function() Ui.Run(Function() w.ResultsLabel.Text).Contains("Έγινε εισαγωγή 2 φορολογουμένων με 4 πεδία"), 10000))
