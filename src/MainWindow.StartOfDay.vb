@@ -40,7 +40,7 @@ Partial Class MainWindow
                             End If
 
                             Try
-                                My.Computer.Network.DownloadFile("http://www.downloads.example/v5/mtf5setup.exe", RealDirectoryPath() & "setup.exe", "", "", True, 5000, True)
+                                My.Computer.Network.DownloadFile("https://www.downloads.example/v5/mtf5setup.exe", RealDirectoryPath() & "setup.exe", "", "", True, 5000, True)
                                 MsgBox("Η νέα έκδοση είναι έτοιμη για εγκατάσταση. Η εφαρμογή θα κλείσει.", MsgBoxStyle.Information, "Κατέβασμα νέας έκδοσης επιτυχές")
                                 Shell(RealDirectoryPath() & "setup.exe", AppWinStyle.NormalFocus, False, -1)
                                 End
@@ -68,7 +68,7 @@ Partial Class MainWindow
                             End If
 
                             Try
-                                My.Computer.Network.DownloadFile("http://www.downloads.example/v5/sp.zip", RealDirectoryPath() & "sp.zip", "", "", True, 5000, True)
+                                My.Computer.Network.DownloadFile("https://www.downloads.example/v5/sp.zip", RealDirectoryPath() & "sp.zip", "", "", True, 5000, True)
                                 Using archive As ZipArchive = ZipFile.OpenRead(RealDirectoryPath() & "sp.zip")
                                     Dim extractRoot As String = Path.GetFullPath(If(String.IsNullOrEmpty(RealDirectoryPath()), ".", RealDirectoryPath()))
                                     If Not extractRoot.EndsWith(Path.DirectorySeparatorChar.ToString()) Then

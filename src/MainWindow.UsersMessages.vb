@@ -325,7 +325,7 @@ Partial Public Class MainWindow
         Try
             If Not My.Computer.FileSystem.DirectoryExists(ChromeDriverNewEXEPath) Then My.Computer.FileSystem.CreateDirectory(ChromeDriverNewEXEPath)
             If My.Computer.FileSystem.FileExists(ChromeDriverNewEXEPath & "chromedriver.zip") Then My.Computer.FileSystem.DeleteFile(ChromeDriverNewEXEPath & "chromedriver.zip")
-            My.Computer.Network.DownloadFile("http://www.vendor.example/app/driver_new/chromedriver-win64.zip", ChromeDriverNewEXEPath & "chromedriver.zip")
+            My.Computer.Network.DownloadFile("https://www.vendor.example/app/driver_new/chromedriver-win64.zip", ChromeDriverNewEXEPath & "chromedriver.zip")
             Using archive = ZipFile.OpenRead(ChromeDriverNewEXEPath & "chromedriver.zip")
                 For Each entry In archive.Entries
                     Dim destinationPath As String = IO.Path.Combine(ChromeDriverNewEXEPath, entry.Name)

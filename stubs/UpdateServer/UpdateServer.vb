@@ -2,20 +2,25 @@
 ' www.downloads-site.example). It is the HTTP proxy the program's web client is pointed at: it answers
 ' the absolute URLs for those hosts from files\<host>\<path>, makes sp.zip from package\ on each request,
 ' counts counter.php?page=X in memory and adds that total as the last line of count\logs\X.txt.
+' HTTPS requests (CONNECT) are answered inside TLS with the certificate named by the second argument.
 ' Other hosts get 502; nothing leaves this machine. It listens on 127.0.0.1 only.
 Imports System.IO
 Imports System.IO.Compression
 Imports System.Net
+Imports System.Net.Security
 Imports System.Net.Sockets
+Imports System.Security.Cryptography.X509Certificates
 Imports System.Text
 Imports System.Threading
 
 Module UpdateServer
     Private Root As String
     Private ReadOnly Counts As New Dictionary(Of String, Integer)
+    Private Certificate As X509Certificate2
 
     Sub Main(args As String())
         Dim port As Integer = If(args.Length > 0, CInt(args(0)), 8446)
+        If args.Length > 1 Then Certificate = New X509Certificate2(args(1), "")
         ' The folder holding files\ and package\: the exe's folder or one of its parents.
         Root = AppDomain.CurrentDomain.BaseDirectory
         For i = 1 To 4
@@ -34,24 +39,28 @@ Module UpdateServer
     Private Sub Serve(client As TcpClient)
         Try
             Using client
-                Dim stream = client.GetStream()
+                Dim stream As Stream = client.GetStream()
                 stream.ReadTimeout = 10000
-                Dim reader As New StreamReader(stream, Encoding.ASCII)
-                Dim parts = If(reader.ReadLine(), "").Split(" "c)
                 Dim host = ""
-                Dim line = reader.ReadLine()
-                Do Until String.IsNullOrEmpty(line)
-                    If line.StartsWith("Host:", StringComparison.OrdinalIgnoreCase) Then host = line.Substring(5).Trim()
-                    line = reader.ReadLine()
-                Loop
+                Dim parts = ReadHead(stream, host)
+                Dim scheme = "http"
+                If parts(0) = "CONNECT" AndAlso Certificate IsNot Nothing Then
+                    Dim established = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                    stream.Write(established, 0, established.Length)
+                    Dim ssl As New SslStream(stream, False)
+                    ssl.AuthenticateAsServer(Certificate, False, System.Security.Authentication.SslProtocols.Tls12, False)
+                    stream = ssl
+                    parts = ReadHead(stream, host)
+                    scheme = "https"
+                End If
                 Dim body As Byte() = {}
                 Dim status = If(parts(0) = "CONNECT", 502, 400)
                 Dim url As Uri = Nothing
                 If parts.Length = 3 AndAlso parts(0) = "GET" AndAlso
-                   ((Uri.TryCreate(parts(1), UriKind.Absolute, url) AndAlso url.Scheme = "http") OrElse Uri.TryCreate("http://" & host & parts(1), UriKind.Absolute, url)) Then
+                   ((Uri.TryCreate(parts(1), UriKind.Absolute, url) AndAlso url.Scheme = "http") OrElse Uri.TryCreate(scheme & "://" & host & parts(1), UriKind.Absolute, url)) Then
                     status = Answer(url, body)
                 End If
-                Console.WriteLine(Date.Now.ToString("HH:mm:ss") & " " & String.Join(" ", parts) & " -> " & status)
+                Console.WriteLine(Date.Now.ToString("HH:mm:ss") & " " & parts(0) & " " & If(url IsNot Nothing, url.ToString(), String.Join(" ", parts.Skip(1))) & " -> " & status)
                 Dim head = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & If(status = 200, " OK", " Error") & vbCrLf &
                     "Content-Type: application/octet-stream" & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
                 stream.Write(head, 0, head.Length)
@@ -61,6 +70,18 @@ Module UpdateServer
             Console.WriteLine("UpdateServer: " & ex.Message)
         End Try
     End Sub
+
+    ' The request line's parts, and the Host header's value in host.
+    Private Function ReadHead(stream As Stream, ByRef host As String) As String()
+        Dim reader As New StreamReader(stream, Encoding.ASCII)
+        Dim parts = If(reader.ReadLine(), "").Split(" "c)
+        Dim line = reader.ReadLine()
+        Do Until String.IsNullOrEmpty(line)
+            If line.StartsWith("Host:", StringComparison.OrdinalIgnoreCase) Then host = line.Substring(5).Trim()
+            line = reader.ReadLine()
+        Loop
+        Return parts
+    End Function
 
     Private Function Answer(url As Uri, ByRef body As Byte()) As Integer
         Dim hostDir = Path.Combine(Root, "files", url.Host.ToLowerInvariant())

@@ -27,7 +27,8 @@ Public Class UpdateTests
     End Sub
 
     ''' <summary>A7 and K8: at start a newer services package is downloaded (the counter counts it),
-    ''' unpacked beside the program and shown in the services list; with the same version nothing is asked.</summary>
+    ''' unpacked beside the program and shown in the services list; with the same version nothing is asked.
+    ''' The package comes over HTTPS.</summary>
     <Fact>
     Public Sub StartInstallsNewerServicesPackage()
         ClientFileTests.NewClientFile()
@@ -42,6 +43,7 @@ Public Class UpdateTests
         Assert.Equal(2, CommandsSettings_PackageVersion)
         Assert.True(Threading.SpinWait.SpinUntil(Function() Ui.Run(Function() ServicesData.Any(Function(s) s.ServiceTag = "EFKA_AsfalistikiIkanotita")), 10000))
         Assert.Equal(before + 1, PackageDownloads())
+        Assert.Contains("GET https://www.downloads.example/v5/sp.zip -> 200", File.ReadAllText("/tmp/mtf-update.log")) ' the stand-in's record (tools/standins.sh)
 
         StartMainWindow()
         Assert.False(Ui.Answer("Βρέθηκε νέα έκδοση υπηρεσιών", DialogResult.No, seconds:=5))
